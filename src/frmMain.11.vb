@@ -475,4 +475,39 @@ err_:
         End If
     End Sub
 
+    ''' <summary>Start-up stage "Loading bans": fills the ban list from the registry.</summary>
+    Private Sub CheckBansLoad()
+        loadbansfromreg()
+    End Sub
+
+    ''' <summary>Start-up stage "Loading Filecheck": fills the file check list from the registry.</summary>
+    Private Sub FilecheckLoad()
+        loadfilecheckfromreg()
+    End Sub
+
+    ''' <summary>
+    ''' Start-up stage: tells in the server port box's tooltip whether its UDP port is free on this
+    ''' machine.
+    ''' </summary>
+    Private Sub PortCheck()
+        Dim port As Integer
+        If Not Integer.TryParse(portmainserver.Text, port) Then Exit Sub
+        Try
+            Using probe As New System.Net.Sockets.UdpClient(port)
+            End Using
+            ToolTip1.SetToolTip(portmainserver, "Port " & port & " is free")
+        Catch ex As System.Net.Sockets.SocketException
+            ToolTip1.SetToolTip(portmainserver, "Port " & port & " is in use")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Start-up stage: shows the game folder as this machine shares it on the network
+    ''' (\\machine\folder) in the folder box's tooltip.
+    ''' </summary>
+    Private Sub GetNetworkpath()
+        If TextBox1.Text = "" Then Exit Sub
+        ToolTip1.SetToolTip(TextBox1, "\\" & Environment.MachineName & "\" & TextBox1.Text.Replace(":", "$").TrimStart("\"c, "/"c))
+    End Sub
+
 End Class

@@ -70,7 +70,7 @@ Partial Class frmMain
     Private loading As Boolean = True
     Private sc As clsScreenCapture = New clsScreenCapture()
     Private ignoreClose As Boolean = True
-    Private screencapimage As clsImg = New clsImg()
+    Friend screencapimage As clsImg = New clsImg()
     Private servermodchecked As Boolean = False
     Private Clientmodchecked As Boolean = False
     Private newPoint As System.Drawing.Point = Nothing

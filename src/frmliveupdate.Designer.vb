@@ -26,7 +26,7 @@ Partial Class frmLiveUpdate
         Me.UC1Label2 = New System.Windows.Forms.Label()
         Me.UC1ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.Button2 = New AlvaTro.Windows.Forms.CommandLink()
+        Me.Button2 = New ArMaTeC.Windows.Forms.CommandLink()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -95,6 +95,6 @@ Partial Class frmLiveUpdate
     End Sub
     Friend WithEvents UC1Label2 As System.Windows.Forms.Label
     Friend WithEvents UC1ProgressBar1 As System.Windows.Forms.ProgressBar
-    Friend WithEvents Button2 As AlvaTro.Windows.Forms.CommandLink
+    Friend WithEvents Button2 As ArMaTeC.Windows.Forms.CommandLink
     Protected WithEvents PictureBox2 As System.Windows.Forms.PictureBox
 End Class

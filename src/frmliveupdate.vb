@@ -86,15 +86,15 @@ Err_Handler:
         'unless user wants to reinstall
         If _dLastMod = _dLastUpdateDate Then
             Dim intSelect As MsgBoxResult
-            Dim oDialog As New AlvaTro.Windows.Forms.VDialog
+            Dim oDialog As New ArMaTeC.Windows.Forms.VDialog
             With oDialog
                 .Owner = Nothing
-                .Buttons = New AlvaTro.Windows.Forms.VDialogButton() {New AlvaTro.Windows.Forms.VDialogButton(AlvaTro.Windows.Forms.VDialogResult.Ok), New AlvaTro.Windows.Forms.VDialogButton(AlvaTro.Windows.Forms.VDialogResult.Cancel)}
+                .Buttons = New ArMaTeC.Windows.Forms.VDialogButton() {New ArMaTeC.Windows.Forms.VDialogButton(ArMaTeC.Windows.Forms.VDialogResult.Ok), New ArMaTeC.Windows.Forms.VDialogButton(ArMaTeC.Windows.Forms.VDialogResult.Cancel)}
                 .WindowTitle = My.Application.Info.Title
                 .MainInstruction = "No new update is available at this time.  Resinstall current version"
-                .MainIcon = AlvaTro.Windows.Forms.VDialogIcon.Information
+                .MainIcon = ArMaTeC.Windows.Forms.VDialogIcon.Information
                 .Content = "Live Update."
-                .FooterIcon = AlvaTro.Windows.Forms.VDialogIcon.Information
+                .FooterIcon = ArMaTeC.Windows.Forms.VDialogIcon.Information
                 .FooterText = "Live Update."
                 .Show()
             End With
@@ -161,15 +161,15 @@ Err_Handler:
         WriteRegistry()
 
         If _dLastMod = _dLastUpdateDate Then
-            Dim oDialog As New AlvaTro.Windows.Forms.VDialog
+            Dim oDialog As New ArMaTeC.Windows.Forms.VDialog
             With oDialog
                 .Owner = Nothing
-                .Buttons = New AlvaTro.Windows.Forms.VDialogButton() {New AlvaTro.Windows.Forms.VDialogButton(AlvaTro.Windows.Forms.VDialogResult.Ok), New AlvaTro.Windows.Forms.VDialogButton(AlvaTro.Windows.Forms.VDialogResult.Cancel)}
+                .Buttons = New ArMaTeC.Windows.Forms.VDialogButton() {New ArMaTeC.Windows.Forms.VDialogButton(ArMaTeC.Windows.Forms.VDialogResult.Ok), New ArMaTeC.Windows.Forms.VDialogButton(ArMaTeC.Windows.Forms.VDialogResult.Cancel)}
                 .WindowTitle = My.Application.Info.Title
                 .MainInstruction = "No new update is available at this time.  Resinstall current version"
-                .MainIcon = AlvaTro.Windows.Forms.VDialogIcon.Information
+                .MainIcon = ArMaTeC.Windows.Forms.VDialogIcon.Information
                 .Content = "Live Update."
-                .FooterIcon = AlvaTro.Windows.Forms.VDialogIcon.Information
+                .FooterIcon = ArMaTeC.Windows.Forms.VDialogIcon.Information
                 .FooterText = "Live Update."
                 .Show()
             End With

@@ -1,0 +1,27 @@
+''' <summary>
+''' What a user's machine has before the program starts: the game folder registered under MAIN,
+''' as the game's installer writes it, and the manifest that the program writes for its own exe on
+''' a first start (so that the test runner is not restarted).
+''' </summary>
+Public Module TestEnvironment
+    Public ReadOnly Property GameFolder As String = Environment.GetEnvironmentVariable("ARMA_GAME_DIR")
+    Public ReadOnly Property StartupPath As String = Application.StartupPath
+
+    Public Sub Prepare()
+        Dim manifest As String = Path.GetFileName(Application.ExecutablePath) & ".manifest"
+        If Not File.Exists(manifest) Then File.WriteAllText(manifest, "")
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\Bohemia Interactive Studio\ArmA").SetValue("MAIN", GameFolder)
+    End Sub
+
+    ''' <summary>The program's main window, created and shown as Program.Main does.</summary>
+    Public Function MainForm() As frmMain
+        Return Ui.Run(Function()
+                          Dim frm As frmMain = My.MyProject.Forms.frmMain
+                          If Not frm.Visible Then
+                              frm.StartPosition = FormStartPosition.CenterScreen
+                              frm.Show()
+                          End If
+                          Return frm
+                      End Function)
+    End Function
+End Module
