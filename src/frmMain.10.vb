@@ -32,7 +32,7 @@ Partial Public Class frmMain
                     For Each Item In lvwItems
                         ' With several rows selected, only the last row's host survives in
                         ' Label36.
-                        Label36.Text = Item.SubItems(1).Text
+                        Label36.Text = Item.SubItems(4).Text
                         Thread.Sleep(0)
                     Next Item
             End Select

@@ -84,6 +84,7 @@ Partial Public Class frmMain
         If File.Exists(TextBox1.Text & "\" & "arma.exe").ToString <> True Then
             TextBox1.Text = Registry.LocalMachine.OpenSubKey("SOFTWARE\Bohemia Interactive Studio\ArmA").GetValue("MAIN")
             regSetValue(regPath, "ArmApath", TextBox1.Text)
+            regSetValue("SOFTWARE\ArMaTeC\ArmaDedicatedServer", "ArmApath", TextBox1.Text)
         End If
         Return True
     End Function
@@ -129,7 +130,7 @@ err_:
         txtIP.Text = Trim(txtIP.Text)
         TabControl1.SelectTab(2)
         TabControl3.SelectTab(0)
-        tbHost.Text = txtIP.Text
+        tbHost.Text = txtIP.Text.Replace("Host Ip: ", "")
         tbPort.Text = portmainserver.Text
         btQuery_Click(Me, System.EventArgs.Empty)
 
@@ -313,6 +314,8 @@ err_:
             oThread.Priority = System.Threading.ThreadPriority.BelowNormal
             oThread.IsBackground = True
             oThread.Start()
+            ' The default settings have to be in the registry before loadsettings reads them.
+            oThread.Join()
             loading = False
             Application.DoEvents()
             Timer6.Enabled = True
@@ -480,9 +483,11 @@ err_:
         loadbansfromreg()
     End Sub
 
-    ''' <summary>Start-up stage "Loading Filecheck": fills the file check list from the registry.</summary>
+    ''' <summary>Start-up stage "Loading Filecheck": fills the file check, mission and message lists from the registry.</summary>
     Private Sub FilecheckLoad()
         loadfilecheckfromreg()
+        loadmissionsfromreg()
+        loadmotdfromreg()
     End Sub
 
     ''' <summary>

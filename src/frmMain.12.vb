@@ -65,7 +65,7 @@ Partial Public Class frmMain
             If DirectPlayusermods.Text <> "" Then
                 usermods = " -mod=" & DirectPlayusermods.Text
             End If
-            DPlay = " -connect=" & DirectPlayPort.Text & " -port=" & DirectPlayIp.Text & DPlayUser
+            DPlay = " -connect=" & DirectPlayIp.Text & " -port=" & DirectPlayPort.Text & DPlayUser
         End If
         ' With only nosplash and window checked this runs "<folder>\arma.exe  -nosplash  -window
         ' ". Extra spaces are harmless here.
@@ -176,7 +176,7 @@ Partial Public Class frmMain
                 .Show()
             End With
             msg = msgbox.Result
-            If msg = MsgBoxResult.Ok Then
+            If msg = MsgBoxResult.Yes Then
                 ' The call with True is reached only after the dialog result check passes.
                 running = isProcessRunning("arma_server", True, "")
             End If
@@ -209,7 +209,7 @@ ErrorHandler:
                 .Show()
             End With
             msg = msgbox.Result
-            If msg = MsgBoxResult.Ok Then
+            If msg = MsgBoxResult.Yes Then
                 running = isProcessRunning("arma", True, "")
             Else
                 Exit Sub

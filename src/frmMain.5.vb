@@ -403,7 +403,7 @@ Partial Public Class frmMain
                     ' the value that was written.
                     VonQuality.Text = 3
                 End If
-                file.WriteLine("   vonCodecQuality=" + VonQuality.Text + ";")
+                file.WriteLine("   vonCodecQuality=" & VonQuality.Value & ";")
             End If
             If CheckBox1.Checked = True Then
                 file.WriteLine("   kickduplicate=1;")

@@ -58,7 +58,7 @@ Partial Public Class frmMain
                 ' With Option Strict Off the integer is converted to the text "3".
                 VonQuality.Text = 3
             End If
-            file = file + "   vonCodecQuality=" + VonQuality.Text + ";" & vbNewLine
+            file = file + "   vonCodecQuality=" & VonQuality.Value & ";" & vbNewLine
         End If
         If CheckBox1.Checked Then
             file = file + "   kickduplicate=1;" & vbNewLine
@@ -78,7 +78,7 @@ Partial Public Class frmMain
         If Serverlogging.Checked Then
             ' OpenSubKey returns Nothing when the key is absent, and the call then fails. This
             ' requires the application key to exist.
-            Dim logfile As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").GetValue("logfilepath"))
+            Dim logfile As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("logfilepath"))
             file = file + "   logFile=" + form1a.quote.Text + logfile + form1a.quote.Text + ";" & vbNewLine
         End If
         If MaxCustomFileSize.Text = "" Then
@@ -96,19 +96,19 @@ Partial Public Class frmMain
         End If
 
         If displayconnection.Checked Then
-            Dim connected As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").GetValue("userconedit"))
+            Dim connected As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("userconedit"))
             file = file + "   onUserConnected=" + form1a.quote.Text + connected + form1a.quote.Text + ";" & vbNewLine
         End If
         If displaydisconnection.Checked Then
-            Dim disconnected As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").GetValue("userdisconedit"))
+            Dim disconnected As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("userdisconedit"))
             file = file + "   onUserDisconnected=" + form1a.quote.Text + disconnected + form1a.quote.Text + ";" & vbNewLine
         End If
         If displaydubbleID.Checked Then
-            Dim dublicateID As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").GetValue("dubbleidedit"))
+            Dim dublicateID As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("dubbleidedit"))
             file = file + "   doubleIdDetected=" + form1a.quote.Text + "server globalChat format['Player %1 is useing the same ID as some one else on this server.', (_this select 0)]" + form1a.quote.Text + ";" & vbNewLine
         End If
         If Displayunsigneddata.Checked Then
-            Dim unsigned As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").GetValue("unsignededit"))
+            Dim unsigned As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("unsignededit"))
             file = file + "   onUnsignedData=" + form1a.quote.Text + unsigned + form1a.quote.Text + ";" & vbNewLine
         End If
 
@@ -142,7 +142,7 @@ Partial Public Class frmMain
         Dim config As String
         Dim missions As String
         Dim count As Integer
-        Dim path As String = "SOFTWARE\ArMaTeC\ArmaDedicatedServer"
+        Dim path As String = "SOFTWARE\AlvaTro\ArmaDedicatedServer"
         ' GetValue returns the default False when the value is missing, and CStr turns it into
         ' "False". A stored value that is literally "False" is also treated as no missions. The
         ' second read at the next branch fetches the real string.
@@ -523,7 +523,7 @@ err_handler:
         Dim mission As String
         Dim missions As String
         Dim missions_var As String
-        Dim path As String = "SOFTWARE\ArMaTeC\ArmaDedicatedServer"
+        Dim path As String = "SOFTWARE\AlvaTro\ArmaDedicatedServer"
 
 
         mission = CStr(Registry.LocalMachine.OpenSubKey(path).GetValue("Missions", False))
@@ -567,7 +567,7 @@ err_handler:
     Public Function removemissionsfromreg(Optional ByVal nssn As String = "") As Boolean
         On Error GoTo err_handler
         Dim missionsstring As String
-        Dim path As String = "SOFTWARE\ArMaTeC\ArmaDedicatedServer"
+        Dim path As String = "SOFTWARE\AlvaTro\ArmaDedicatedServer"
         missionsstring = CStr(Registry.LocalMachine.OpenSubKey(path).GetValue("Missions", False))
         If missionsstring = "False" Then
         Else

@@ -517,7 +517,7 @@ Err_Handler:
             sCmdLine1 = "regedit.exe /c /s " & form1a.quote.Text & Application.StartupPath & "\defaultarmatech.file" & form1a.quote.Text
 
 
-            Call Shell(sCmdLine1, AppWinStyle.MinimizedFocus)
+            Call Shell(sCmdLine1, AppWinStyle.MinimizedFocus, True)
             System.Windows.Forms.Application.DoEvents()
             ArmAPathCheck()
             contigListBox1.Items.Add(TextBox1.Text)

@@ -20,6 +20,11 @@ Module ShellStandIn
             program = command
             arguments = ""
         End If
+        ' As CreateProcess does, a bare program name is looked up on the PATH.
+        If Not program.Contains("\") AndAlso Not program.Contains("/") Then
+            Dim found = Environment.GetEnvironmentVariable("PATH").Split(IO.Path.PathSeparator).Select(Function(folder) IO.Path.Combine(folder, program)).FirstOrDefault(AddressOf IO.File.Exists)
+            If found IsNot Nothing Then program = found
+        End If
         Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False}
         If Style = AppWinStyle.Hide Then info.CreateNoWindow = True
         Dim started As Process = Process.Start(info)

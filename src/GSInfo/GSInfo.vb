@@ -492,7 +492,7 @@ Public Class GSInfo
         Dim i As Integer
         ' The reply becomes one flat array of fields; all indexing below counts positions in this
         ' array.
-        Dim splitData() As String = serverdata.Split("" & Chr(0) & Chr(7))
+        Dim splitData() As String = serverdata.Split(New Char() {Chr(0), Chr(7)})
         bsas = ""
         ' Fields are read as key/value pairs: the key sits at an even index and its value at the
         ' next one. Keys not listed below are skipped.
