@@ -84,7 +84,6 @@ Partial Public Class frmMain
         If File.Exists(TextBox1.Text & "\" & "arma.exe").ToString <> True Then
             TextBox1.Text = Registry.LocalMachine.OpenSubKey("SOFTWARE\Bohemia Interactive Studio\ArmA").GetValue("MAIN")
             regSetValue(regPath, "ArmApath", TextBox1.Text)
-            regSetValue("SOFTWARE\ArMaTeC\ArmaDedicatedServer", "ArmApath", TextBox1.Text)
         End If
         Return True
     End Function

@@ -263,7 +263,7 @@ error_failer:
         contigCheckBox3.Checked = regGetValue(regpath, "contigCheck3")
         contigCheckBox4.Checked = regGetValue(regpath, "contigCheck4")
         'Startup
-        TextBox1.Text = regGetValue(regpath, "ArmApath")
+        TextBox1.Text = regGetValue("SOFTWARE\AlvaTro\ArmaDedicatedServer", "ArmApath")
         AutoStartOnLoad.Checked = regGetValue(regpath, "AutoStartOnLoad")
         'Basic tab
         Invisableserver.Checked = regGetValue(regpath, "Invisableserver")
@@ -353,7 +353,7 @@ error_failer:
         regSetValue(regpath, "contigCheck3", contigCheckBox3.Checked)
         regSetValue(regpath, "contigCheck4", contigCheckBox4.Checked)
         'Startup
-        regSetValue(regpath, "ArmApath", TextBox1.Text)
+        regSetValue("SOFTWARE\AlvaTro\ArmaDedicatedServer", "ArmApath", TextBox1.Text)
         regSetValue(regpath, "AutoStartOnLoad", AutoStartOnLoad.Checked)
 
         'Basic tab

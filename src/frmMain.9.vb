@@ -504,7 +504,7 @@ Err_Handler:
     End Function
     Private Sub FirstBootSettings()
         Dim ServiceName As String = ""
-        Dim KeyMachinet As String = "SOFTWARE\ArMaTeC\ArmaDedicatedServer"
+        Dim KeyMachinet As String = "SOFTWARE\AlvaTro\ArmaDedicatedServer"
         ' The marker file decides first boot. While it is absent, the defaults are imported into
         ' the registry and the marker is written below, so later starts take the Else branch.
         ' loadalldefaults deletes the marker to force this path again.
