@@ -2,6 +2,9 @@
 ' program's command lines with Windows paths ("...\arma_server.exe ...", "regedit.exe /c /s ...").
 ' On Windows it hands on to Interaction.Shell; elsewhere it splits the command line into the
 ' program and its arguments and starts it with Process.Start, which MONO_IOMAP lets take them.
+' Mono keeps each process's registry in memory and writes it back later, so a child process's
+' registry changes would be lost to the program: a managed program (the regedit stand-in) is run
+' inside the program's own process instead, where it shares the program's registry.
 Module ShellStandIn
 
     Public Function Shell(ByVal PathName As String, Optional ByVal Style As AppWinStyle = AppWinStyle.MinimizedFocus, Optional ByVal Wait As Boolean = False, Optional ByVal Timeout As Integer = -1) As Integer
@@ -25,6 +28,11 @@ Module ShellStandIn
             Dim found = Environment.GetEnvironmentVariable("PATH").Split(IO.Path.PathSeparator).Select(Function(folder) IO.Path.Combine(folder, program)).FirstOrDefault(AddressOf IO.File.Exists)
             If found IsNot Nothing Then program = found
         End If
+        If IsManaged(program) Then
+            Dim args = Text.RegularExpressions.Regex.Matches(arguments, """[^""]*""|\S+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Value.Trim(""""c)).ToArray
+            Reflection.Assembly.LoadFrom(program).EntryPoint.Invoke(Nothing, New Object() {args})
+            Return 0
+        End If
         Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False}
         If Style = AppWinStyle.Hide Then info.CreateNoWindow = True
         Dim started As Process = Process.Start(info)
@@ -33,6 +41,15 @@ Module ShellStandIn
             Return 0
         End If
         Return started.Id
+    End Function
+
+    Private Function IsManaged(ByVal program As String) As Boolean
+        Try
+            Reflection.AssemblyName.GetAssemblyName(program)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
 
 End Module

@@ -1,11 +1,15 @@
 Public Class StartupTests
     <Fact>
-    Public Sub MainWindowOpensWithItsTabPages()
+    Public Sub StartUpRunsToItsEndAndImportsTheDefaults()
         Dim frm = MainForm()
-        Dim pages = Ui.Run(Function() frm.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Name).ToList)
-        Assert.Contains("TabPage1", pages)
-        Assert.Contains("TabPage21", pages)
-        Assert.Contains("TabPage24", pages)
-        Assert.Equal(7, Ui.Run(Function() frm.TabControl7.TabPages.Count))
+        Assert.True(Ui.Run(Function() CBool(GetType(frmMain).GetField("_Initialized", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))))
+        Assert.True(Ui.ErrorDialogs().Count = 0, String.Join(vbLf, Ui.ErrorDialogs()))
+        ' First boot imports the default settings script and leaves its marker file.
+        Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(StartupPath, "removemetoreset.settings"))))
+        Dim settings = Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer")
+        Assert.Equal("armedass.master.gamespy.com", settings.GetValue("reportingIP"))
+        Assert.Equal(1, Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("screencapscChoice"))
+        Assert.Equal(GameFolder, Ui.Run(Function() frm.TextBox1.Text))
+        Assert.Equal("Offline", Ui.Run(Function() frm.Label55.Text))
     End Sub
 End Class
