@@ -310,6 +310,7 @@ Err_Handler:
     'cpu memory information
     Public Sub get_memory_info()
         InitializeControls()                ' Zero the labels and set control properties.
+        _OperatingSystemMajorVersion = Environment.OSVersion.Version.Major
         Application.DoEvents()              ' Allow Windows to finish.
 
         GetMemoryInfo()                     ' Get Memory Info.
@@ -463,6 +464,46 @@ Err_Handler:
     End Sub
 
     ''' <summary>
+    ''' The memory boxes' tooltips: each picture and text box pair shows what it measures and its
+    ''' current figure. The hover also records the mouse position that the page-file analysis
+    ''' needs before it sets its advice.
+    ''' </summary>
+    Private Sub BoxHover_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        PictureBoxAvailablePageFile.MouseHover, TextBoxAvailablePageFile.MouseHover, _
+        PictureBoxFreePhysicalMemory.MouseHover, TextBoxFreePhysicalMemory.MouseHover, _
+        PictureBoxPageFileStatus.MouseHover, TextBoxPageFileStatus.MouseHover, _
+        PictureBoxPercentFreePhysicalMemory.MouseHover, TextBoxPercentFreePhysicalMemory.MouseHover, _
+        PictureBoxPercentUsedPhysicalMemory.MouseHover, TextBoxPercentUsedPhysicalMemory.MouseHover, _
+        PictureBoxPhysicalMemoryStatus.MouseHover, TextBoxPhysicalMemoryStatus.MouseHover, _
+        PictureBoxTotalPageFileSize.MouseHover, TextBoxTotalPageFile.MouseHover, _
+        PictureBoxTotalPhysicalMemory.MouseHover, TextBoxTotalPhysicalMemory.MouseHover, _
+        PictureBoxUsedPhysicalMemory.MouseHover, TextBoxUsedPhysicalMemory.MouseHover
+
+        _MousePosition = Control.MousePosition
+        Dim hovered As Control = CType(sender, Control)
+        Select Case hovered.Name.Replace("PictureBox", "").Replace("TextBox", "")
+            Case "AvailablePageFile"
+                SetupToolTip(hovered, "Available Page File", "The part of the page file not in use: " & TextBoxAvailablePageFile.Text)
+            Case "FreePhysicalMemory"
+                SetupToolTip(hovered, "Free Physical Memory", "The physical memory not in use: " & TextBoxFreePhysicalMemory.Text)
+            Case "PageFileStatus"
+                SetupToolTip(hovered, "Page File Status", TextBoxPageFileStatus.Text)
+            Case "PercentFreePhysicalMemory"
+                SetupToolTip(hovered, "Free Physical Memory %", "The percentage of physical memory not in use: " & TextBoxPercentFreePhysicalMemory.Text)
+            Case "PercentUsedPhysicalMemory"
+                SetupToolTip(hovered, "Used Physical Memory %", "The percentage of physical memory in use: " & TextBoxPercentUsedPhysicalMemory.Text)
+            Case "PhysicalMemoryStatus"
+                SetupToolTip(hovered, "Physical Memory Status", "Below 30 % of the physical memory in use is excellent, 30 to 59 % good, 60 % and more poor: " & TextBoxPhysicalMemoryStatus.Text)
+            Case "TotalPageFileSize", "TotalPageFile"
+                SetupToolTip(hovered, "Total Page File", "The size of the page file: " & TextBoxTotalPageFile.Text)
+            Case "TotalPhysicalMemory"
+                SetupToolTip(hovered, "Total Physical Memory", "The physical memory installed: " & TextBoxTotalPhysicalMemory.Text)
+            Case "UsedPhysicalMemory"
+                SetupToolTip(hovered, "Used Physical Memory", "The physical memory in use: " & TextBoxUsedPhysicalMemory.Text)
+        End Select
+    End Sub
+
+    ''' <summary>
     ''' Refreshes the memory figures on each tick. DoEvents lets pending paint and input run between
     ''' reading and drawing.
     ''' </summary>
@@ -542,10 +583,10 @@ Err_Handler:
         'Current Physical Memory Installed
         If _OperatingSystemMajorVersion = 5 Then
             'Suggested for Windows XP, 2000 Servers and 2003 Servers
-            Select Case _TotalPhysicalMemory
+            Select Case _TotalPhysicalMemory \ 1024
                 Case Is < 524288 '512 MB - Very Poor
                     Me.PictureBoxTotalPhysicalMemory.Image = My.Resources.VeryPoor
-                ' 524288 is 512 × 1024 and 1048576 is 1024 × 1024. Select Case takes the first
+                ' The total is rated in KB: 524288 KB is 512 MB and 1048576 KB is 1 GB. Select Case takes the first
                 ' match, so exactly 1048576 rates Good.
                 Case 524288 To 1048576 '512 MB - 1GB - Marginal
                     Me.PictureBoxTotalPhysicalMemory.Image = My.Resources.Good
@@ -554,7 +595,7 @@ Err_Handler:
             End Select
         ElseIf _OperatingSystemMajorVersion >= 6 Then
             'Suggested for Vista and Windows 7
-            Select Case _TotalPhysicalMemory
+            Select Case _TotalPhysicalMemory \ 1024
                 ' On version 6 and later, exactly 1048575 falls into the second case and rates
                 ' Good.
                 Case Is < 1048575    '1 GB - Very Poor

@@ -319,7 +319,7 @@ Partial Public Class frmMain
 
                 Case 95 To 100
 
-                    control.Image = My.Resources.Usage_101
+                    control.Image = My.Resources.Usage_10
 
                 ' Reached only for values below 0 or above 100.
                 Case Else

@@ -2,7 +2,7 @@ Public Class StartupTests
     <Fact>
     Public Sub StartUpRunsToItsEndAndImportsTheDefaults()
         Dim frm = MainForm()
-        Assert.True(Ui.Run(Function() CBool(GetType(frmMain).GetField("_Initialized", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))))
+        Assert.True(Ui.Run(Function() CBool(Member(frm, "_Initialized"))))
         Assert.True(Ui.ErrorDialogs().Count = 0, String.Join(vbLf, Ui.ErrorDialogs()))
         ' First boot imports the default settings script and leaves its marker file.
         Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(StartupPath, "removemetoreset.settings"))))

@@ -24,4 +24,22 @@ Public Module TestEnvironment
                           Return frm
                       End Function)
     End Function
+
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+
+    ''' <summary>A private field or WithEvents control of the form.</summary>
+    Public Function Member(ByVal obj As Object, ByVal name As String) As Object
+        Dim prop = obj.GetType.GetProperty(name, Hidden)
+        If prop IsNot Nothing Then Return prop.GetValue(obj)
+        Return obj.GetType.GetField(name, Hidden).GetValue(obj)
+    End Function
+
+    Public Sub SetMember(ByVal obj As Object, ByVal name As String, ByVal value As Object)
+        obj.GetType.GetField(name, Hidden).SetValue(obj, value)
+    End Sub
+
+    ''' <summary>Calls a private method of the form, as its event or timer would.</summary>
+    Public Function CallMember(ByVal obj As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return obj.GetType.GetMethod(name, Hidden).Invoke(obj, args)
+    End Function
 End Module

@@ -80,7 +80,7 @@ Public Module Ui
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
             If Not frm.Modal OrElse Not frm.Visible Then Continue For
-            Dim texts = AllControls(frm).OfType(Of Label).Select(Function(l) l.Text).Where(Function(t) t <> "")
+            Dim texts = AllControls(frm).OfType(Of Label).Select(Function(l) l.Text).Concat(AllControls(frm).OfType(Of TreeView).SelectMany(Function(t) t.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))).Where(Function(t) t <> "")
             Dim boxes = AllControls(frm).OfType(Of TextBox).Where(Function(t) Not t.ReadOnly).ToList
             SyncLock Dialogs
                 Dialogs.Add(frm.Text & ": " & String.Join(" | ", texts))
