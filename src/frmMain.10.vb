@@ -303,7 +303,7 @@ Err_Handler:
         Dim Counter As Integer = 0
         Dim item As ListViewItem
         Do Until Counter > Folder.Length - 1
-            FolderName = TextBox1.Text & "\"
+            FolderName = TextBox1.Text & IO.Path.DirectorySeparatorChar
             ' Strips the base path to leave the bare folder name, e.g. "C:\Game\@mod" with base
             ' "C:\Game" gives "@mod".
             Folder(Counter) = Replace(Folder(Counter), FolderName, "")
@@ -337,7 +337,7 @@ Err_Handler:
         Dim item As ListViewItem
         ' Same listing as ServerModSelectionload; only the target ListView differs.
         Do Until Counter > Folder.Length - 1
-            FolderName = TextBox1.Text & "\"
+            FolderName = TextBox1.Text & IO.Path.DirectorySeparatorChar
             Folder(Counter) = Replace(Folder(Counter), FolderName, "")
             If controlfolder(0) = Folder(Counter) Or controlfolder(1) = Folder(Counter) Or controlfolder(2) = Folder(Counter) Or controlfolder(3) = Folder(Counter) Or controlfolder(4) = Folder(Counter) Or controlfolder(5) = Folder(Counter) Or controlfolder(6) = Folder(Counter) Or controlfolder(7) = Folder(Counter) Or controlfolder(8) = Folder(Counter) Then
             Else

@@ -105,7 +105,7 @@ Partial Public Class frmMain
         End If
         If displaydubbleID.Checked Then
             Dim dublicateID As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("dubbleidedit"))
-            file = file + "   doubleIdDetected=" + form1a.quote.Text + "server globalChat format['Player %1 is useing the same ID as some one else on this server.', (_this select 0)]" + form1a.quote.Text + ";" & vbNewLine
+            file = file + "   doubleIdDetected=" + form1a.quote.Text + dublicateID + form1a.quote.Text + ";" & vbNewLine
         End If
         If Displayunsigneddata.Checked Then
             Dim unsigned As String = CStr(Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("unsignededit"))

@@ -257,10 +257,10 @@ oops:
                         For Each lvitem In .Items
                             ' ListViewItem.ToString gives "ListViewItem: {text}", so stripping the
                             ' wrapper leaves the item text, e.g. "ListViewItem: {@mod}" becomes
-                            ' "@mod". Any "}" inside the text is stripped too, so such names never
-                            ' match.
+                            ' "@mod" (Mono writes "ListViewItem: @mod", without braces). Any "}"
+                            ' inside the text is stripped too, so such names never match.
                             lvstring = lvitem.ToString.Replace("}", "")
-                            lvstring = lvstring.Replace("ListViewItem: {", "")
+                            lvstring = lvstring.Replace("ListViewItem: {", "").Replace("ListViewItem: ", "")
                             If lvstring = strChunk Then
                                 lvitem.Checked = True
                             End If
@@ -365,7 +365,7 @@ oops:
                         .BeginUpdate()
                         For Each lvitem In .Items
                             lvstring = lvitem.ToString.Replace("}", "")
-                            lvstring = lvstring.Replace("ListViewItem: {", "")
+                            lvstring = lvstring.Replace("ListViewItem: {", "").Replace("ListViewItem: ", "")
                             If lvstring = strChunk Then
                                 lvitem.Checked = True
                             End If
