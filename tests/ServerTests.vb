@@ -69,4 +69,139 @@ Public Class ServerTests
         Assert.True(Ui.Run(Function() again.ListViewspmods.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "@listmod").Checked))
         Ui.Run(Sub() again.Dispose())
     End Sub
+
+    Private Shared Function Preview(ByVal frm As frmMain) As String
+        Return Ui.Run(Function()
+                          CallMember(frm, "currentconfig")
+                          Return frm.CurrentConfig1.RichTextBox5.Text.Replace(vbCr, "")
+                      End Function)
+    End Function
+
+    <Fact>
+    Public Sub StartWritesTheConfigThePreviewShowsAndRunsTheServerWithIt()
+        Dim frm = MainForm()
+        Directory.CreateDirectory(Path.Combine(GameFolder, "@startmod"))
+        Dim cmdline As String = Path.Combine(GameFolder, "arma_server.cmdline.txt")
+        File.Delete(cmdline)
+        Press(frm, "butinsertmission_Click", "MPSTART.SARA", "3", "4")
+        Press(frm, "butinsertmain_Click", "Server started by the test")
+        Press(frm, "butinsertfilecheck_Click", "AddOns\start.pbo")
+        Ui.Run(Sub()
+                   frm.servername.Text = "Test Server"
+                   frm.serverpassword.Text = "join"
+                   frm.Adminpassword.Text = "admin"
+                   frm.maxplayers.Text = "12"
+                   frm.DisableVoN.Checked = True
+                   frm.VonQuality.Value = 7
+                   frm.Serverlogging.Checked = True
+                   frm.checkfilesCB.Checked = True
+                   frm.displaydubbleID.Checked = True
+                   frm.cadetmode.Checked = True
+                   frm.Invisableserver.Checked = True
+                   frm.ServerModSelectionload(frm.ListViewservermods)
+                   frm.loadservermodsfromreg("")
+                   frm.ListViewservermods.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "@startmod").Checked = True
+               End Sub)
+        Dim expected As String = Preview(frm)
+        Try
+            Press(frm, "btnstart_Click")
+            Dim written As String = File.ReadAllText(Path.Combine(GameFolder, "server.cfg")).Replace(vbCr, "")
+            Assert.Equal(expected, written)
+            For Each line In {"   password=""join"";", "   passwordAdmin=""admin"";", "   hostname=""Test Server"";", "   maxPlayers=12;", "      ""Server started by the test"",",
+                              "   vonCodecQuality=7;", "   logFile=""logfile.txt"";", "      ""AddOns\start.pbo"",", "      template=MPSTART.SARA;", "      param1=3;", "      param2=4;", "      cadetMode=1;",
+                              "   doubleIdDetected=""server globalChat format['Player %1 is useing the same ID as some one else on this server.', (_this select 0)]"";"}
+                Assert.Contains(line, written.Split(ChrW(10)))
+            Next
+            Assert.True(Ui.WaitFor(Function() File.Exists(cmdline) AndAlso File.ReadAllText(cmdline) <> ""))
+            Dim mods As String = Ui.Run(Function() frm.servermods.Text)
+            Assert.Contains("@startmod", mods)
+            Assert.Equal("-server -config=server.cfg -port=2302 -mod=" & mods, File.ReadAllText(cmdline).TrimEnd)
+        Finally
+            For Each server In Process.GetProcessesByName("arma_server")
+                server.Kill()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StateShowsWhatRunsAndTheCloseButtonsEndItOnYes()
+        Dim frm = MainForm()
+        Dim server = Process.Start(Path.Combine(GameFolder, "arma_server.exe"))
+        Dim client As Process = Nothing
+        Try
+            Assert.True(Ui.WaitFor(Function() frm.servertates.Text = "arma_server.exe Activated", 12000))
+            Ui.Answers.Enqueue("No")
+            Ui.Run(Sub() CallMember(frm, "Button23_Click", frm, EventArgs.Empty))
+            Assert.False(server.WaitForExit(1000))
+            Ui.Answers.Enqueue("Yes")
+            Ui.Run(Sub() CallMember(frm, "Button23_Click", frm, EventArgs.Empty))
+            Assert.True(server.WaitForExit(5000))
+
+            client = Process.Start(Path.Combine(GameFolder, "arma.exe"))
+            Assert.True(Ui.WaitFor(Function() frm.servertates.Text = "arma.exe Activated", 12000))
+            Ui.Answers.Enqueue("Yes")
+            Ui.Run(Sub() CallMember(frm, "Button7_Click", frm, EventArgs.Empty))
+            Assert.True(client.WaitForExit(5000))
+            Assert.True(Ui.WaitFor(Function() frm.servertates.Text = "No Server State", 12000))
+        Finally
+            For Each p In {server, client}
+                If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfigLeavesOutWhatIsOffAndFillsBlankSizes()
+        Dim frm = MainForm()
+        Ui.Run(Sub()
+                   frm.DisableVoN.Checked = False
+                   frm.VonPort.Text = ""
+                   frm.MaxCustomFileSize.Text = ""
+                   frm.checkfilesCB.Checked = False
+                   frm.battleeye.Checked = False
+                   frm.cadetmode.Checked = True
+                   frm.Veteranmode.Checked = True
+               End Sub)
+        Dim lines = Preview(frm).Split(ChrW(10))
+        Assert.DoesNotContain(lines, Function(l) l.Contains("disableVoN") OrElse l.Contains("vonCodecQuality") OrElse l.Contains("voiceport") OrElse l.Contains("checkfiles"))
+        Assert.Contains("   MaxCustomFileSize=0;", lines)
+        Assert.Equal("0", Ui.Run(Function() frm.MaxCustomFileSize.Text))
+        Assert.Contains("   BattlEye=0;", lines)
+        ' Veteran and cadet mode clear each other, so only veteran mode's line is written.
+        Assert.False(Ui.Run(Function() frm.cadetmode.Checked))
+        Assert.DoesNotContain("      cadetMode=1;", lines)
+        Assert.Equal(Ui.Run(Function() frm.ListBoxservmiss.Items.Count), lines.Where(Function(l) l = "      cadetMode=0;").Count)
+    End Sub
+
+    <Fact>
+    Public Sub EventMessagesAreEditedAndReachTheConfig()
+        Dim frm = MainForm()
+        Ui.Run(Sub() frm.displayconnection.Checked = True)
+        Press(frm, "userconedit_Click", "server globalChat 'hello'")
+        Assert.Contains("   onUserConnected=""server globalChat 'hello'"";", Preview(frm).Split(ChrW(10)))
+        ' An empty answer puts the default message back.
+        Press(frm, "userconedit_Click", "")
+        Assert.Contains("   onUserConnected=""server globalChat format['Player %1 is joining the mission.', (_this select 0)]"";", Preview(frm).Split(ChrW(10)))
+    End Sub
+
+    <Fact>
+    Public Sub BandwidthPresetsAndTheBattlEyeBox()
+        Dim frm = MainForm()
+        Press(frm, "Button39_Click")
+        Assert.Equal({"3072000", "6144000", "0.005"}, Ui.Run(Function() {frm.serverBWmax.Text, frm.serverBWmaxOver.Text, frm.MinErrorSend.Text}))
+        Press(frm, "Button36_Click")
+        Assert.Equal({"16384000", "32768000", "0.008"}, Ui.Run(Function() {frm.serverBWmax.Text, frm.serverBWmaxOver.Text, frm.MinErrorSend.Text}))
+        Ui.Run(Sub() frm.TabControl1.SelectedTab = frm.TabPage1)
+        Directory.CreateDirectory(Path.Combine(GameFolder, "BattlEye"))
+        File.WriteAllText(Path.Combine(GameFolder, "BattlEye", "BEServer.dll"), "")
+        Try
+            Ui.Run(Sub()
+                       frm.TextBox1.Text = ""
+                       frm.TextBox1.Text = GameFolder
+                   End Sub)
+            Assert.True(Ui.Run(Function() frm.battleeye.Visible))
+        Finally
+            Directory.Delete(Path.Combine(GameFolder, "BattlEye"), True)
+        End Try
+    End Sub
 End Class
