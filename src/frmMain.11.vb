@@ -436,12 +436,12 @@ err_:
         Timer4.Enabled = True
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cadetmode.CheckedChanged
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Cadet and veteran mode are mutually exclusive, so ticking one clears the other.
         If cadetmode.Checked = True Then Veteranmode.Checked = False
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Veteranmode.CheckedChanged
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Veteranmode.Checked = True Then cadetmode.Checked = False
     End Sub
 

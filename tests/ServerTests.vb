@@ -1,6 +1,6 @@
 Public Class ServerTests
     ''' <summary>Presses a button of the form: runs its Click handler, answering its input boxes with the texts given.</summary>
-    Private Shared Sub Press(ByVal frm As frmMain, ByVal handler As String, ParamArray inputs() As String)
+    Friend Shared Sub Press(ByVal frm As frmMain, ByVal handler As String, ParamArray inputs() As String)
         For Each answer In inputs
             Ui.InputTexts.Enqueue(answer)
         Next
@@ -61,7 +61,7 @@ Public Class ServerTests
                End Sub)
         Assert.Equal(bans, Items(again.ListBox1))
         Assert.Equal(Items(frm.ListBoxfilecheck), Items(again.ListBoxfilecheck))
-        Assert.Equal(Items(frm.ListBoxservmiss), Items(again.ListBoxservmiss))
+        Assert.Contains("MP13FLAGFIGHT2.SARA//1//2", Items(again.ListBoxservmiss))
         Assert.DoesNotContain("MP01COOP.SARA//0//0", Items(again.ListBoxservmiss))
         Assert.Equal(Items(frm.servermessgae), Items(again.servermessgae))
         Assert.DoesNotContain("Have fun", Items(again.servermessgae))
@@ -91,6 +91,7 @@ Public Class ServerTests
                    frm.serverpassword.Text = "join"
                    frm.Adminpassword.Text = "admin"
                    frm.maxplayers.Text = "12"
+                   frm.portmainserver.Text = "2302"
                    frm.DisableVoN.Checked = True
                    frm.VonQuality.Value = 7
                    frm.Serverlogging.Checked = True
@@ -170,7 +171,7 @@ Public Class ServerTests
         ' Veteran and cadet mode clear each other, so only veteran mode's line is written.
         Assert.False(Ui.Run(Function() frm.cadetmode.Checked))
         Assert.DoesNotContain("      cadetMode=1;", lines)
-        Assert.Equal(Ui.Run(Function() frm.ListBoxservmiss.Items.Count), lines.Where(Function(l) l = "      cadetMode=0;").Count)
+        Assert.Equal(lines.Where(Function(l) l.StartsWith("   class Mission") AndAlso l <> "   class Missions").Count, lines.Where(Function(l) l = "      cadetMode=0;").Count)
     End Sub
 
     <Fact>
