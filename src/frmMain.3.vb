@@ -179,7 +179,7 @@ Err_Handler:
                     dt = dt.ToString.Replace(":", ".")
                     ' The extension is the selected item text, so "Png" gives ".Png". An item must
                     ' be selected, or Items(-1) raises an error.
-                    savePath = My.Application.Info.DirectoryPath & "\images\" & dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
+                    savePath = IO.Path.Combine(My.Application.Info.DirectoryPath, "images", dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex)))
                     ' The item text must match one of these six names exactly for a file to be
                     ' written.
                     Select Case CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
@@ -203,7 +203,7 @@ Err_Handler:
                 Case Is = 2
                     dt = Now.ToString.Replace("/", "-")
                     dt = dt.ToString.Replace(":", ".")
-                    savePath = My.Application.Info.DirectoryPath & "\images\" & dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
+                    savePath = IO.Path.Combine(My.Application.Info.DirectoryPath, "images", dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex)))
                     Select Case CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
                         Case Is = "Gif"
                             sc.captureActiveWindow().Save(savePath, Imaging.ImageFormat.Gif)
@@ -237,7 +237,7 @@ Err_Handler:
                     ElseIf screencapimage.regionDrawn Then
                         dt = Now.ToString.Replace("/", "-")
                         dt = dt.ToString.Replace(":", ".")
-                        savePath = My.Application.Info.DirectoryPath & "\images\" & dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
+                        savePath = IO.Path.Combine(My.Application.Info.DirectoryPath, "images", dt & "." & CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex)))
 
                         Select Case CStr(screencapFiletype.Items(screencapFiletype.SelectedIndex))
                             Case Is = "Gif"

@@ -8,7 +8,7 @@ Public Class StartupTests
         Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(StartupPath, "removemetoreset.settings"))))
         Dim settings = Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer")
         Assert.Equal("armedass.master.gamespy.com", settings.GetValue("reportingIP"))
-        Assert.Equal(1, Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("screencapscChoice"))
+        Assert.Equal("logfile.txt", Registry.LocalMachine.OpenSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer").GetValue("logfilepath"))
         Assert.Equal(GameFolder, Ui.Run(Function() frm.TextBox1.Text))
         Assert.Equal("Offline", Ui.Run(Function() frm.Label55.Text))
     End Sub

@@ -15,15 +15,24 @@ Public Module TestEnvironment
 
     ''' <summary>The program's main window, created and shown as Program.Main does.</summary>
     Public Function MainForm() As frmMain
-        Return Ui.Run(Function()
-                          Dim frm As frmMain = My.MyProject.Forms.frmMain
-                          If Not frm.Visible Then
-                              frm.StartPosition = FormStartPosition.CenterScreen
-                              frm.Show()
-                          End If
-                          Return frm
-                      End Function)
+        Dim shown As Boolean = False
+        Dim main As frmMain = Ui.Run(Function()
+                                         Dim frm As frmMain = My.MyProject.Forms.frmMain
+                                         If Not frm.Visible Then
+                                             frm.StartPosition = FormStartPosition.CenterScreen
+                                             frm.Show()
+                                             shown = True
+                                         End If
+                                         Return frm
+                                     End Function)
+        ' Form1_Load leaves its loading threads (settings, lists, system figures) running; they
+        ' set the controls a test is about to change, so the first show waits for them.
+        If shown AndAlso Not _loaded Then Ui.Pump(3000)
+        _loaded = True
+        Return main
     End Function
+
+    Private _loaded As Boolean
 
     Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
 

@@ -74,6 +74,12 @@ void *GetForegroundWindow(void) {
                            XA_WINDOW, &type, &format, &n, &left, &data) == Success && data && n) w = *(Window *)data;
     if (data) XFree(data);
     if (!w) XGetInputFocus(d, &w, &revert);
+    /* With no window manager the focus follows the pointer: the top-level window under it. */
+    if (w == PointerRoot) {
+        Window root, child = 0; int rx, ry, wx, wy; unsigned int mask;
+        XQueryPointer(d, DefaultRootWindow(d), &root, &child, &rx, &ry, &wx, &wy, &mask);
+        w = child;
+    }
     if (w == PointerRoot || w == None) w = DefaultRootWindow(d);
     return (void *)(uintptr_t)w;
 }
