@@ -559,7 +559,7 @@ oops:
 
         ' The watcher is pointed at the startup folder on each tick, the folder that holds
         ' settings.contig.
-        contigFileSystemWatcher1.Path = Application.StartupPath & "\"
+        contigFileSystemWatcher1.Path = Application.StartupPath & IO.Path.DirectorySeparatorChar
 
         Exit Sub
 oops:
@@ -567,7 +567,7 @@ oops:
         Err.Clear()
         Resume Next
     End Sub
-    Private Sub contigFileSystemWatcher1_Changed(ByVal sender As System.Object, ByVal e As System.IO.FileSystemEventArgs)
+    Private Sub contigFileSystemWatcher1_Changed(ByVal sender As System.Object, ByVal e As System.IO.FileSystemEventArgs) Handles contigFileSystemWatcher1.Changed
         contigLabel1.Text = "Saved"
     End Sub
 

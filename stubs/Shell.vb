@@ -3,7 +3,7 @@
 ' On Windows it hands on to Interaction.Shell; elsewhere it splits the command line into the
 ' program and its arguments and starts it with Process.Start, which MONO_IOMAP lets take them.
 ' Mono keeps each process's registry in memory and writes it back later, so a child process's
-' registry changes would be lost to the program: a managed program (the regedit stand-in) is run
+' registry changes would be lost to the program: the regedit stand-in, a managed program, is run
 ' inside the program's own process instead, where it shares the program's registry.
 Module ShellStandIn
 
@@ -28,7 +28,7 @@ Module ShellStandIn
             Dim found = Environment.GetEnvironmentVariable("PATH").Split(IO.Path.PathSeparator).Select(Function(folder) IO.Path.Combine(folder, program)).FirstOrDefault(AddressOf IO.File.Exists)
             If found IsNot Nothing Then program = found
         End If
-        If IsManaged(program) Then
+        If IO.Path.GetFileName(program).Equals("regedit.exe", StringComparison.OrdinalIgnoreCase) AndAlso IsManaged(program) Then
             Dim args = Text.RegularExpressions.Regex.Matches(arguments, """[^""]*""|\S+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Value.Trim(""""c)).ToArray
             Reflection.Assembly.LoadFrom(program).EntryPoint.Invoke(Nothing, New Object() {args})
             Return 0
