@@ -99,6 +99,7 @@ Public Class ServerCheckTests
     Public Sub JoinAndSinglePlayerStartTheClientWithTheChosenServer()
         Dim frm = LoadedList(MainForm())
         Dim cmdline As String = Path.Combine(GameFolder, "arma.cmdline.txt")
+        ' StartSP hides the window; the tray icon brings it back.
         Dim started = Function() As String
                           Assert.True(Ui.WaitFor(Function() File.Exists(cmdline) AndAlso File.ReadAllText(cmdline) <> ""))
                           Dim text As String = File.ReadAllText(cmdline).Trim
@@ -124,14 +125,14 @@ Public Class ServerCheckTests
                    frm.DirectPlayUser.Text = "Tester"
                    frm.DirectPlayusermods.Text = "@client"
                    CallMember(frm, "StartSP_Click", frm, EventArgs.Empty)
-                   frm.Show()
+                   CallMember(frm, "NotifyIcon1_DoubleClick", frm, EventArgs.Empty)
                End Sub)
         Assert.Equal("-nosplash -connect=127.0.0.1 -port=" & QueryPort & " -name=Tester -mod=@client", started())
         ' Without a port nothing starts and the program's own message is shown.
         Ui.Run(Sub()
                    frm.DirectPlayPort.Text = ""
                    CallMember(frm, "StartSP_Click", frm, EventArgs.Empty)
-                   frm.Show()
+                   CallMember(frm, "NotifyIcon1_DoubleClick", frm, EventArgs.Empty)
                End Sub)
         Assert.Contains(Ui.Dialogs, Function(d) d.StartsWith("Missing setting...:"))
         Assert.False(File.Exists(cmdline))
