@@ -99,6 +99,7 @@ Public Class ServerTests
                    frm.displaydubbleID.Checked = True
                    frm.cadetmode.Checked = True
                    frm.Invisableserver.Checked = True
+                   frm.Netlog.Checked = False
                    frm.ServerModSelectionload(frm.ListViewservermods)
                    frm.loadservermodsfromreg("")
                    frm.ListViewservermods.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "@startmod").Checked = True
