@@ -187,7 +187,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub BandwidthPresetsAndTheBattlEyeBox()
+    Public Sub BandwidthPresetsTheGameFolderAndTheBattlEyeBox()
         Dim frm = MainForm()
         Press(frm, "Button39_Click")
         Assert.Equal({"3072000", "6144000", "0.005"}, Ui.Run(Function() {frm.serverBWmax.Text, frm.serverBWmaxOver.Text, frm.MinErrorSend.Text}))
@@ -197,10 +197,14 @@ Public Class ServerTests
         Directory.CreateDirectory(Path.Combine(GameFolder, "BattlEye"))
         File.WriteAllText(Path.Combine(GameFolder, "BattlEye", "BEServer.dll"), "")
         Try
+            ' Choosing the game folder with the path button checks it for BattlEye.
             Ui.Run(Sub()
                        frm.TextBox1.Text = ""
-                       frm.TextBox1.Text = GameFolder
+                       frm.FolderBrowserDialog1.SelectedPath = GameFolder
                    End Sub)
+            Ui.Answers.Enqueue("OK")
+            Ui.Run(Sub() CallMember(frm, "btnpath_Click", frm, EventArgs.Empty))
+            Assert.Equal(GameFolder, Ui.Run(Function() frm.TextBox1.Text))
             Assert.True(Ui.Run(Function() frm.battleeye.Visible))
         Finally
             Directory.Delete(Path.Combine(GameFolder, "BattlEye"), True)
