@@ -109,6 +109,10 @@ Public Class ServerTests
             Press(frm, "btnstart_Click")
             Dim written As String = File.ReadAllText(Path.Combine(GameFolder, "server.cfg")).Replace(vbCr, "")
             Assert.Equal(expected, written)
+            ' The Current Config page counts the config's missions and checked files.
+            Dim lines = written.Split(ChrW(10))
+            Assert.Equal({"Missions :" & lines.Count(Function(l) l.StartsWith("   class Mission") AndAlso l <> "   class Missions"), "File Check :" & lines.Count(Function(l) l.StartsWith("      """) AndAlso l.EndsWith(""",") AndAlso l.Contains("\"))},
+                         Ui.Run(Function() {frm.CurrentConfig1.ToolStripStatusLabel2.Text, frm.CurrentConfig1.ToolStripStatusLabel3.Text}))
             For Each line In {"   password=""join"";", "   passwordAdmin=""admin"";", "   hostname=""Test Server"";", "   maxPlayers=12;", "      ""Server started by the test"",",
                               "   vonCodecQuality=7;", "   logFile=""logfile.txt"";", "      ""AddOns\start.pbo"",", "      template=MPSTART.SARA;", "      param1=3;", "      param2=4;", "      cadetMode=1;",
                               "   doubleIdDetected=""server globalChat format['Player %1 is useing the same ID as some one else on this server.', (_this select 0)]"";"}
