@@ -91,7 +91,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub TrayHidesAndShowsTheWindowAndExitAsksFirst()
+    Public Sub TrayShowsAndHidesTheWindowItDragsAndExitAsksFirst()
         Dim frm = MainForm()
         Ui.Run(Sub() CallMember(frm, "NotifyIcon1_DoubleClick", frm, EventArgs.Empty))
         Assert.Equal({"1", "False"}, Ui.Run(Function() {frm.hidd.Text, CStr(frm.Visible)}))
@@ -101,6 +101,16 @@ Public Class SettingsTests
         Assert.Equal({"1", "False", "Show"}, Ui.Run(Function() {frm.hidd.Text, CStr(frm.Visible), frm.MenuItem1.Text}))
         Ui.Run(Sub() CallMember(frm, "MenuItem1_Click", frm, EventArgs.Empty))
         Assert.Equal({"0", "True", "Hide"}, Ui.Run(Function() {frm.hidd.Text, CStr(frm.Visible), frm.MenuItem1.Text}))
+        ' Dragging the body with the left button moves the window with the pointer.
+        Dim before As Point = Ui.Run(Function() frm.Location)
+        Ui.Run(Sub()
+                   Cursor.Position = before + New Size(30, 10)
+                   CallMember(frm, "frmMain_MouseDown", frm, New MouseEventArgs(MouseButtons.Left, 1, 30, 10, 0))
+                   Cursor.Position = before + New Size(80, 50)
+                   CallMember(frm, "frmMain_MouseMove", frm, New MouseEventArgs(MouseButtons.Left, 0, 30, 10, 0))
+               End Sub)
+        Assert.Equal(before + New Size(50, 40), Ui.Run(Function() frm.Location))
+        Ui.Run(Sub() frm.Location = before)
         ' Exit asks first; Cancel keeps the program running.
         Click(frm, "cmnuExit_Click", "Cancel")
         Assert.Contains(Ui.Dialogs, Function(d) d.Contains("Would you like to exit."))
