@@ -15,8 +15,8 @@ Partial Class frmMain
         'OpenDlg
         '
         Me.OpenDlg.DefaultExt = "file"
-        Me.OpenDlg.FileName = "pelmenix.file"
-        Me.OpenDlg.Filter = "pelmenix Backup|pelmenix.file"
+        Me.OpenDlg.FileName = "armatech.file"
+        Me.OpenDlg.Filter = "armatech Backup|armatech.file"
         '
         'FB
         '

@@ -211,6 +211,7 @@ err_:
     End Function
 
     Private Sub btQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btQuery.Click
+        On Error GoTo err_
         ' The query needs both host and port filled in.
         If (tbHost.Text = "" Or tbPort.Text = "") Then
             vistamsgbox("Server Check", "You need to enter and IP/PORT combination.", 3, 1, "AlvaTro Input Check Reporter.")

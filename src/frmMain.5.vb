@@ -199,9 +199,10 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function loadArmAXml(ByVal iFileName As String) As Boolean
         Dim cXmlDocument As XmlDocument = New XmlDocument()
-        ' A new Collection replaces the old one on every call, but lvwServices is not cleared
-        ' here, so rows from earlier calls remain.
+        ' A new Collection replaces the old one on every call, and lvwServices is cleared with
+        ' it, so only the rows of this list remain.
         cColContacts = New Collection()
+        Me.lvwServices.Items.Clear()
         armacountry.Text = ""
         armacreatedat.Text = ""
         armadedicated.Text = ""
@@ -509,7 +510,6 @@ Partial Public Class frmMain
                 ' "a//b//c<armaregkey>d//e//f" writes Mission0 with template a, param1 b and
                 ' param2 c, then Mission1 with template d, param1 e and param2 f.
                 Dim m As String() = RegularExpressions.Regex.Split(regkey, regkeyseperator)
-                ListBoxservmiss.Items.Clear()
                 Dim text As String
                 number = 0
                 For Each text In m

@@ -17,7 +17,6 @@ Public Class ServerCheckTests
     Private Shared Function LoadedList(ByVal frm As frmMain) As frmMain
         WriteServerList()
         Ui.Run(Sub()
-                   frm.lvwServices.Items.Clear()
                    CallMember(frm, "servinfobutLoad_Click", frm, EventArgs.Empty)
                    frm.TabControl1.SelectTab(2)
                    frm.TabControl3.SelectTab(2)
@@ -55,6 +54,14 @@ Public Class ServerCheckTests
         Assert.Equal("3,12,40", Column(frm.lvwServices, 12))
         Ui.Run(Sub() CallMember(frm, "lvwServices_ColumnClick", frm.lvwServices, New ColumnClickEventArgs(12)))
         Assert.Equal("40,12,3", Column(frm.lvwServices, 12))
+        ' Loading a changed list shows just its servers.
+        File.WriteAllLines(Environment.GetEnvironmentVariable("SERVER_LIST"), {
+            "name;host;port;country;mission;island;players;version",
+            "Delta Server;10.0.0.4;2305;FR;Coop;Sara;50;1.08",
+            "Bravo Server;127.0.0.1;" & QueryPort & ";GB;Coop;Rahmadi;3;1.08"})
+        Ui.Run(Sub() CallMember(frm, "servinfobutLoad_Click", frm, EventArgs.Empty))
+        Assert.Equal("Delta Server,Bravo Server", Column(frm.lvwServices, 10))
+        Assert.Equal("ArmA Server Number 1 of 2.", Ui.Run(Function() frm.servinfolblContactNum.Text))
     End Sub
 
     <Fact>
@@ -93,6 +100,16 @@ Public Class ServerCheckTests
                    CallMember(frm, "btQuery_Click", frm, EventArgs.Empty)
                End Sub)
         Assert.Contains(Ui.Dialogs, Function(d) d.Contains("You need to enter and IP/PORT combination."))
+        ' A port where nothing answers: the program reports the error and goes on.
+        Dim silent As New UdpClient(0)
+        Dim port As Integer = CType(silent.Client.LocalEndPoint, IPEndPoint).Port
+        silent.Close()
+        Ui.Run(Sub()
+                   CType(Member(frm, "tbHost"), TextBox).Text = "127.0.0.1"
+                   CType(Member(frm, "tbPort"), TextBox).Text = CStr(port)
+                   CallMember(frm, "btQuery_Click", frm, EventArgs.Empty)
+               End Sub)
+        Assert.Contains(Ui.ErrorDialogs, Function(d) d.Contains("Function: btQuery_Click"))
     End Sub
 
     <Fact>

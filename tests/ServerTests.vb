@@ -109,6 +109,8 @@ Public Class ServerTests
             Press(frm, "btnstart_Click")
             Dim written As String = File.ReadAllText(Path.Combine(GameFolder, "server.cfg")).Replace(vbCr, "")
             Assert.Equal(expected, written)
+            ' The Missions list still shows the missions after Start.
+            Assert.Contains("MPSTART.SARA//3//4", Items(frm.ListBoxservmiss))
             ' The Current Config page counts the config's missions and checked files.
             Dim lines = written.Split(ChrW(10))
             Assert.Equal({"Missions :" & lines.Count(Function(l) l.StartsWith("   class Mission") AndAlso l <> "   class Missions"), "File Check :" & lines.Count(Function(l) l.StartsWith("      """) AndAlso l.EndsWith(""",") AndAlso l.Contains("\"))},

@@ -44,6 +44,8 @@ Public Class SettingsTests
         Click(frm, "createbakup_Click", "OK")
         Dim backup As String = Path.Combine(folder, "armatech.file")
         Assert.Contains("""servername""=""Backed Up Server""", File.ReadAllText(backup))
+        ' Restore's dialog lists the file that Backup wrote.
+        Assert.Equal(Path.GetFileName(backup), Ui.Run(Function() frm.OpenDlg.Filter.Split("|"c)(1)))
         Ui.Run(Sub()
                    frm.servername.Text = "Changed After Backup"
                    frm.savesettings()

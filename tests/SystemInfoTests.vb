@@ -127,11 +127,12 @@ Public Class SystemInfoTests
     End Sub
 
     <Fact>
-    Public Sub ServicesPageSaysWhenTheServiceManagerCannotBeRead()
+    Public Sub ServicesPageListsThisMachinesServices()
         Dim frm = MainForm()
-        Dim first As ListViewItem = Ui.Run(Function() frm.SERVICES1.ListViewServices.Items(0))
-        Assert.Equal("Services unavailable", first.Text)
-        Assert.True(Ui.ErrorDialogs().Count = 0, String.Join(vbLf, Ui.ErrorDialogs()))
+        Dim script As String = Directory.GetFiles("/etc/init.d").First
+        Dim row As String() = Ui.Run(Function() frm.SERVICES1.ListViewServices.Items.Cast(Of ListViewItem).Where(Function(i) i.Text = Path.GetFileName(script)).Select(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray).Single)
+        Assert.Contains(row(1), File.ReadAllText(script))
+        Assert.Contains(row(2), {"Running", "Stopped"})
     End Sub
 
     <Fact>
