@@ -74,12 +74,16 @@ Public Class SettingsTests
         Dim frm = MainForm()
         Dim folder As String = Path.Combine(StartupPath, "images")
         Directory.CreateDirectory(folder)
-        Ui.Run(Sub() frm.contigFolderBrowserDialog1.SelectedPath = folder)
+        ' The watcher reports the save; the contig timer clears the label again within a second.
+        Dim reported As Boolean = False
+        Ui.Run(Sub()
+                   frm.contigFolderBrowserDialog1.SelectedPath = folder
+                   AddHandler frm.contigLabel1.TextChanged, Sub() reported = reported OrElse frm.contigLabel1.Text = "Saved"
+               End Sub)
         Click(frm, "contigButton3_Click", "OK")
         Dim saved = File.ReadAllLines(Path.Combine(StartupPath, "settings.contig"))
         Assert.Contains(folder, saved)
-        ' The watcher reports the save.
-        Assert.True(Ui.WaitFor(Function() frm.contigLabel1.Text = "Saved", 5000))
+        Assert.True(Ui.WaitFor(Function() reported, 5000))
         Ui.Run(Sub()
                    frm.contigListBox1.SelectedIndex = frm.contigListBox1.Items.IndexOf(folder)
                    CallMember(frm, "contigButton4_Click_1", frm, EventArgs.Empty)
