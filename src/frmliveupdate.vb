@@ -55,12 +55,12 @@ Public Class frmLiveUpdate
 
             Dim oRequest As HttpWebRequest = CType(WebRequest.Create(_sDownloadUrl), HttpWebRequest)
             Dim oResponse As HttpWebResponse = CType(oRequest.GetResponse(), HttpWebResponse)
-            oResponse.Close()
             _iContentLength = oResponse.ContentLength
             Me.UC1ProgressBar1.Maximum = (_iContentLength \ 1024) 'contentlength in kb
 
             'Check last modified date on remote server
             _dLastMod = oResponse.LastModified
+            oResponse.Close()
 
             If _dLastMod = _dLastUpdateDate Then
                 UC1Label2.Text = "No new update is available at this time..."
@@ -188,7 +188,6 @@ Err_Handler:
 Err_Handler:
         modLogError.Err_Handler(True, Err.Number, Err.Description, "ArmA Dedicated server(GUI)", "ContinueInstall")
         Err.Clear()
-        Resume Next
     End Sub
     Private Sub ReadRegistry()
         On Error GoTo Err_Handler
@@ -273,8 +272,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         modLogError.Err_Handler(True, Err.Number, Err.Description, "ArmA Dedicated server(GUI)", "Unzip")
-        Err.Clear()
-        Resume Next
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
     Private Function IsInsideFolder(ByVal sPath As String, ByVal sFolder As String) As Boolean
         Try
@@ -370,7 +368,7 @@ Err_Handler:
                 _oStream.Close()
                 _oFile.Close()
                 _oWebClient.Dispose()
-                ContinueInstall()
+                Me.Invoke(New MethodInvoker(AddressOf ContinueInstall))
                 Exit Sub
             End If
 
@@ -388,7 +386,11 @@ Err_Handler:
             'Start another download
             _oStream.BeginRead(_DataBuffer, 0, 8192, AddressOf AsynDownload, Nothing)
         Catch ex As Exception
-            Application.DoEvents()
+            Dim iErr As Integer = Err.Number
+            _oStream.Close()
+            _oFile.Close()
+            _oWebClient.Dispose()
+            Me.Invoke(Sub() modLogError.Err_Handler(True, iErr, ex.Message, "ArmA Dedicated server(GUI)", "AsynDownload"))
         End Try
 
         If _Cancel = True Then
@@ -443,8 +445,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         modLogError.Err_Handler(True, Err.Number, Err.Description, "ArmA Dedicated server(GUI)", "DecryptFile")
-        Err.Clear()
-        Resume Next
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
     Private Sub MoveFiles(ByVal sSourcePath As String, ByVal sDestinationPath As String)
         On Error GoTo Err_Handler
@@ -483,8 +484,7 @@ Err_Handler:
         Exit Sub
 Err_Handler:
         modLogError.Err_Handler(True, Err.Number, Err.Description, "ArmA Dedicated server(GUI)", "MoveFiles")
-        Err.Clear()
-        Resume Next
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
     Private Sub frmLiveUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo Err_Handler
