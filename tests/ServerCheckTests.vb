@@ -172,7 +172,7 @@ Public Class ServerCheckTests
     <Fact>
     Public Sub GSInfoReadsTheKeysAndThePlayerRecords()
         MainForm()
-        Dim values As New Dictionary(Of String, String) From {{"hostname", "Parsed Server"}, {"password", "1"}, {"equalModRequired", "0"}, {"maxplayers", "32"}, {"numplayers", "2"}}
+        Dim values As New Dictionary(Of String, String) From {{"hostname", "Parsed Server"}, {"password", "1"}, {"equalModRequired", "0"}, {"maxplayers", "32"}, {"numplayers", "2"}, {"gameState", "6"}}
         Dim keys As New List(Of String)
         For Each key In {"gamename", "gamever", "groupid", "hostname", "hostport", "mapname", "gametype", "numplayers", "maxplayers", "gamemode", "timelimit",
                          "param1", "param2", "currentVersion", "requiredVersion", "mod", "equalModRequired", "password", "gameState", "impl", "platform",
@@ -189,7 +189,11 @@ Public Class ServerCheckTests
         Assert.Equal(32, info.MaxPlayers)
         Assert.True(info.Password)
         Assert.False(info.EqualModRequired)
+        Assert.Equal("Game in progress", info.GameState)
         ' An empty name drops its record; a score that is not a number counts as 0.
         Assert.Equal({"Anna Blue 15 2", "Bert Red 0 4"}, info.Players.Select(Function(p) p.Name & " " & p.Team & " " & p.Score & " " & p.Deaths))
+        ' A host name that does not resolve is reported like a server that does not answer.
+        Dim unknown = Ui.Run(Function() New GSInfo.GSInfo("no-such-host.invalid", port))
+        Assert.Empty(unknown.Players)
     End Sub
 End Class

@@ -64,105 +64,108 @@ Public Class MasterServer
             .Tables("Server").PrimaryKey = pk
         End With
 
-        Dim armedassServer As IPHostEntry = System.Net.Dns.GetHostEntry("armedass.master.gamespy.com")
-        ' Only the first resolved address is tried; a failed lookup throws out of this function.
-        Dim master As IPAddress = IPAddress.Parse(armedassServer.AddressList(0).ToString())
+        Try
+            Dim armedassServer As IPHostEntry = System.Net.Dns.GetHostEntry("armedass.master.gamespy.com")
+            ' Only the first resolved address is tried; a failed lookup throws out of this function.
+            Dim master As IPAddress = IPAddress.Parse(armedassServer.AddressList(0).ToString())
 
-        sock.Bind(New IPEndPoint(IPAddress.Any, 0))
-        sock.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, 1000)
-        ' A receive that times out after 1000 ms throws and is caught below, leaving no records to
-        ' parse.
-        sock.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, 1000)
-        ' Connecting the UDP socket fixes the remote end, so Send needs no address.
-        sock.Connect(New IPEndPoint(master, 28910))
-        Dim testTemp As String = "0.0.0.0:0"
-        Do Until loopFlag = False
-            MsgBox(loopFlag)
-            Dim sendByteArray As Byte() = New Byte(4 + text.GetByteCount(testTemp) + text.GetByteCount(pFilter)) {}
-
-            sendByteArray(0) = 49 'set the first bit to a string request
-            sendByteArray(1) = 255 'command to send which server to star from query
-            ' The NUL written after the start address separates it from the filter text.
-            text.GetBytes(testTemp & ChrW(0) & pFilter, 0, text.GetByteCount(testTemp & ChrW(0) & pFilter), sendByteArray, 2)
-            sock.Send(sendByteArray)
-            Dim pRemoteIPEndPoint As EndPoint = New IPEndPoint(0, 0)
-            receivedLength = 0
-            Try
-                receivedLength = sock.ReceiveFrom(data, pRemoteIPEndPoint)
-                ' Only the second reply is parsed. If this call times out, the first reply's
-                ' length and data stay in place.
-                receivedLength = sock.ReceiveFrom(data, pRemoteIPEndPoint)
-                MsgBox("flag1 = True" & receivedLength.ToString())
-                flag1 = True
-            Catch
-                MsgBox("flag1 = False")
-                flag1 = False
-            End Try
-            ' The first six bytes of the reply are skipped.
-            structPos = 6
+            sock.Bind(New IPEndPoint(IPAddress.Any, 0))
+            sock.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, 1000)
+            ' A receive that times out after 1000 ms throws and is caught below, leaving no records to
+            ' parse.
+            sock.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, 1000)
+            ' Connecting the UDP socket fixes the remote end, so Send needs no address.
+            sock.Connect(New IPEndPoint(master, 28910))
+            Dim testTemp As String = "0.0.0.0:0"
             Do Until loopFlag = False
-                If structPos + 6 > receivedLength Then
-                    'reply ended without a terminating record
-                    ipConverted = "0.0.0.0"
-                    serverPort = 0
-                    Exit Do
-                End If
-                Array.Copy(data, structPos, receivedata, 0, 4)
-                structPos = structPos + 4
-                serverPort = BitConverter.ToInt16(data, structPos)
-                ' Swaps the little-endian read into wire order. Bytes 09 08 read as 2057, then
-                ' become 2312.
-                serverPort = Net.IPAddress.HostToNetworkOrder(CShort(serverPort))
-                structPos = structPos + 2
-                ipConverted = String.Format("{0}.{1}.{2}.{3}", receivedata(0), receivedata(1), receivedata(2), receivedata(3))
-                Dim serverAddress As System.Net.IPAddress = System.Net.IPAddress.Parse(ipConverted)
+                Debug.Print(loopFlag)
+                Dim sendByteArray As Byte() = New Byte(4 + text.GetByteCount(testTemp) + text.GetByteCount(pFilter)) {}
+
+                sendByteArray(0) = 49 'set the first bit to a string request
+                sendByteArray(1) = 255 'command to send which server to star from query
+                ' The NUL written after the start address separates it from the filter text.
+                text.GetBytes(testTemp & ChrW(0) & pFilter, 0, text.GetByteCount(testTemp & ChrW(0) & pFilter), sendByteArray, 2)
+                sock.Send(sendByteArray)
+                Dim pRemoteIPEndPoint As EndPoint = New IPEndPoint(0, 0)
+                receivedLength = 0
                 Try
-                    ' One endpoint object is reused, so its text is copied into the row.
-                    tempIPEndPoint.Address = serverAddress
-                    tempIPEndPoint.Port = serverPort
-                    flag3 = False
-                    MsgBox("flag3 = False")
+                    receivedLength = sock.ReceiveFrom(data, pRemoteIPEndPoint)
+                    ' Only the second reply is parsed. If this call times out, the first reply's
+                    ' length and data stay in place.
+                    receivedLength = sock.ReceiveFrom(data, pRemoteIPEndPoint)
+                    Debug.Print("flag1 = True" & receivedLength.ToString())
+                    flag1 = True
                 Catch
-                    flag3 = True
-                    MsgBox("flag3 = true")
+                    Debug.Print("flag1 = False")
+                    flag1 = False
                 End Try
-                ' True flag3 is an exit condition
-                loopFlag = flag3
-                If loopFlag = False Then
-                    'reset loopflag and move to a new class function (e.g. check for server validity) from here
-                    loopFlag = ipConverted = "0.0.0.0"
+                ' The first six bytes of the reply are skipped.
+                structPos = 6
+                Do Until loopFlag = False
+                    If structPos + 6 > receivedLength Then
+                        'reply ended without a terminating record
+                        ipConverted = "0.0.0.0"
+                        serverPort = 0
+                        Exit Do
+                    End If
+                    Array.Copy(data, structPos, receivedata, 0, 4)
+                    structPos = structPos + 4
+                    serverPort = BitConverter.ToInt16(data, structPos)
+                    ' Swaps the little-endian read into wire order. Bytes 09 08 read as 2057, then
+                    ' become 2312; the mask keeps ports above 32767 positive.
+                    serverPort = Net.IPAddress.HostToNetworkOrder(CShort(serverPort)) And &HFFFF
+                    structPos = structPos + 2
+                    ipConverted = String.Format("{0}.{1}.{2}.{3}", receivedata(0), receivedata(1), receivedata(2), receivedata(3))
+                    Dim serverAddress As System.Net.IPAddress = System.Net.IPAddress.Parse(ipConverted)
+                    Try
+                        ' One endpoint object is reused, so its text is copied into the row.
+                        tempIPEndPoint.Address = serverAddress
+                        tempIPEndPoint.Port = serverPort
+                        flag3 = False
+                        Debug.Print("flag3 = False")
+                    Catch
+                        flag3 = True
+                        Debug.Print("flag3 = true")
+                    End Try
+                    ' True flag3 is an exit condition
+                    loopFlag = flag3
                     If loopFlag = False Then
-                        '<>True free to store server record in dataset
-                        server(0) = tempIPEndPoint.ToString
-                        'Check to prevent entering duplicate records
-                        'True duplicate rec already exists so we don't add it
-                        loopFlag = pAddresses.Tables("Server").Rows.Find(tempIPEndPoint.ToString) IsNot Nothing
+                        'reset loopflag and move to a new class function (e.g. check for server validity) from here
+                        loopFlag = ipConverted = "0.0.0.0"
                         If loopFlag = False Then
-                            pAddresses.Tables("Server").Rows.Add(server)
-                            MsgBox("Server = " & server.ToString())
+                            '<>True free to store server record in dataset
+                            server(0) = tempIPEndPoint.ToString
+                            'Check to prevent entering duplicate records
+                            'True duplicate rec already exists so we don't add it
+                            loopFlag = pAddresses.Tables("Server").Rows.Find(tempIPEndPoint.ToString) IsNot Nothing
+                            If loopFlag = False Then
+                                pAddresses.Tables("Server").Rows.Add(server)
+                                Debug.Print("Server = " & server.ToString())
+                            End If
                         End If
                     End If
+                    'record each response
+                    server_count = server_count + 1
+                    loopTotal = loopTotal + 1
+                    Debug.Print(data.Length & " s1: " & ipConverted.ToString & " i4: " & loopTotal.ToString)
+                Loop
+                testTemp = ipConverted & ":" & serverPort
+                loopTotal = 0
+                loopFlag = testTemp <> "0.0.0.0:0"
+                If loopFlag = False Then
+                    'exit condition for second loop
+                    flag2 = True
+                    Debug.Print("flag2 = True")
                 End If
-                'record each response
-                server_count = server_count + 1
-                loopTotal = loopTotal + 1
-                MsgBox(data.Length & " s1: " & ipConverted.ToString & " i4: " & loopTotal.ToString)
+                ' This replaces the value set above, so the scan ends only once flag2 is set.
+                loopFlag = Not flag2
+                Debug.Print("flag4 = " & loopFlag)
             Loop
-            testTemp = ipConverted & ":" & serverPort
-            loopTotal = 0
-            loopFlag = testTemp <> "0.0.0.0:0"
-            If loopFlag = False Then
-                'exit condition for second loop
-                flag2 = True
-                MsgBox("flag2 = True")
-            End If
-            ' This replaces the value set above, so the scan ends only once flag2 is set.
-            loopFlag = Not flag2
-            MsgBox("flag4 = " & loopFlag)
-        Loop
-        serverCount = server_count
-        sock.Close()
-        Return pAddresses
+            serverCount = server_count
+            Return pAddresses
+        Finally
+            sock.Close()
+        End Try
     End Function
 
 End Class

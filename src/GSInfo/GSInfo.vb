@@ -230,11 +230,7 @@ Public Class GSInfo
         Get
             Dim result As String = ""
             Select Case mGameState
-                Case "2"
-                Case "6"
-                Case "9"
-                Case "13"
-                Case "14"
+                Case "2", "6", "9", "13", "14"
                     result = "Game in progress"
             End Select
             Return result
@@ -454,13 +450,14 @@ Public Class GSInfo
 
     Private Function getServerInfo() As String
         Dim sInfo As String = ""
-        ' Passing host and port sets the default remote endpoint, so Send needs no address and
-        ' Receive only accepts datagrams from that endpoint.
-        Dim client As New Net.Sockets.UdpClient(mHost, mPort)
+        ' Connecting to host and port sets the default remote endpoint, so Send needs no address
+        ' and Receive only accepts datagrams from that endpoint.
+        Dim client As New Net.Sockets.UdpClient()
         ' In milliseconds: Receive gives up after 10 seconds with a SocketException, which the
         ' Catch below turns into a message box and an empty result.
         client.Client.ReceiveTimeout = 10000
         Try
+            client.Connect(mHost, mPort)
 
             Dim send_bytes As Byte() = New [Byte]() {&HFE, &HFD, &H0, &H4, &H5, &H6, &H7, &HFF, &HFF, &HFF}
             client.Send(send_bytes, send_bytes.Length)
