@@ -26,6 +26,7 @@ Partial Public Class frmMain
             ' Only a count of exactly zero exits early.
             Select Case iNumItems.ToString
                 Case Is = "0"
+                    Me.lvwServices.Enabled = True
                     Exit Sub
                 Case Else
                     iRecsAffected = 0
@@ -37,9 +38,10 @@ Partial Public Class frmMain
                     Next Item
             End Select
         End With
-        ' The loop ends only when armahost shows the same host text that was copied into Label36
-        ' from the selected row, so it steps through the contacts until that host is displayed.
-        Do Until armahost.Text = Label36.Text
+        ' The loop ends when armahost shows the same host text that was copied into Label36
+        ' from the selected row, or when every contact has been shown once without it.
+        Dim iTries As Integer = 0
+        Do Until armahost.Text = Label36.Text Or iTries > cColContacts.Count
             ' Wraps to 0 and then adds 1, so the index runs 1 to Count, matching the 1-based
             ' Collection. With 3 contacts it goes 2, 3, 1, 2 and so on.
             If cIntCurContact >= cColContacts.Count Then cIntCurContact = 0
@@ -47,8 +49,13 @@ Partial Public Class frmMain
                 cIntCurContact += 1
                 displayCurrentContact(False)
             End If
+            iTries += 1
             Thread.Sleep(0)
         Loop
+        If armahost.Text <> Label36.Text Then
+            Me.lvwServices.Enabled = True
+            Exit Sub
+        End If
         ' The tabs are switched before joining so the join runs against the visible page.
         TabControl1.SelectTab(2)
         TabControl3.SelectTab(1)

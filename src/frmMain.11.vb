@@ -80,9 +80,10 @@ Partial Public Class frmMain
         Dim regPath As String = "SOFTWARE\AlvaTro\ArmaDedicatedServer"
 
         ' If arma.exe is not in the chosen folder, the path comes from the game's own MAIN
-        ' registry value and is saved. The function returns True on every path.
+        ' registry value (empty when the game's key is missing) and is saved. The function
+        ' returns True on every path.
         If File.Exists(TextBox1.Text & "\" & "arma.exe").ToString <> True Then
-            TextBox1.Text = Registry.LocalMachine.OpenSubKey("SOFTWARE\Bohemia Interactive Studio\ArmA").GetValue("MAIN")
+            TextBox1.Text = Registry.LocalMachine.OpenSubKey("SOFTWARE\Bohemia Interactive Studio\ArmA")?.GetValue("MAIN")
             regSetValue(regPath, "ArmApath", TextBox1.Text)
         End If
         Return True
@@ -305,7 +306,7 @@ err_:
             ' When the application's registry key is gone, the settings file is deleted so the
             ' settings start over.
             If Not regHandler.DoesKeyExist(clsNGSRegistry.ERegistryPossibleRoots.HKEY_LOCALE_MACHINE, "SOFTWARE\AlvaTro\ArmaDedicatedServer") Then
-                Kill(Application.StartupPath & "\removemetoreset.settings")
+                IO.File.Delete(Application.StartupPath & "\removemetoreset.settings")
             End If
 
             ' oThread is reused for every start-up thread, so only the last one stays referenced.

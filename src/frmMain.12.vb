@@ -123,6 +123,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             Err_Handler(True, Err().Number, Err().Description, "ArmA Dedicated server(GUI)", "LoadBasicListViewFile")
             Err.Clear()
+            lvwView.EndUpdate()
         Finally
             FileClose(intFile)
         End Try

@@ -33,8 +33,8 @@ Err_Handler:
     End Sub
     Private Sub tmrStatus_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrStatus.Tick
         On Error GoTo Err_Handler
-        mblnStandBy = SystemParametersInfo(83, 0, 0, 0)
-        mblnOff = SystemParametersInfo(84, 0, 0, 0)
+        SystemParametersInfo(83, 0, mblnStandBy, 0)
+        SystemParametersInfo(84, 0, mblnOff, 0)
         Exit Sub
 Err_Handler:
         Call Err_Handler(True, CStr(Err.Number), Err.Description, "ArmA Dedicated server(GUI)", "Button2_Click")
@@ -77,7 +77,7 @@ Err_Handler:
         If running2 = True Then
             servertates.Text = "arma_server.exe Activated"
             Me.NotifyIcon1.Icon = Me.NotifyIcon2.Icon
-            Me.NotifyIcon1.Text = "arma.exe is Running"
+            Me.NotifyIcon1.Text = "arma_server.exe is Running"
             SetProcessWorkingSetSize()
         ElseIf running = True Then
             servertates.Text = "arma.exe Activated"
@@ -89,13 +89,12 @@ Err_Handler:
             Me.NotifyIcon1.Icon = Me.Icon
             Me.NotifyIcon1.Text = servertates.Text
             currentconfig()
-            ' This runs only while no server process is found and CheckBox2 is enabled. An empty
-            ' box keeps the current interval.
-            If autosavetime.Text <> "" And CheckBox2.Enabled Then
+            ' This runs only while no server process is found and CheckBox2 is enabled. A box that
+            ' is empty, not a number, or outside 1 to 35791 minutes keeps the current interval:
+            ' Timer.Interval rejects 0 or less, and anything above 35791 overflows Int32.
+            If IsNumeric(autosavetime.Text) AndAlso CDbl(autosavetime.Text) >= 1 AndAlso CDbl(autosavetime.Text) < 35791.5 AndAlso CheckBox2.Enabled Then
                 autsavetimer1 = CInt(autosavetime.Text)
-                ' Minutes become milliseconds, so 5 gives 5 × 1000 × 60 = 300000. Text that CInt
-                ' cannot convert raises an error that this sub does not catch. Timer.Interval
-                ' rejects 0 or less, and anything above 35791 overflows Int32.
+                ' Minutes become milliseconds, so 5 gives 5 × 1000 × 60 = 300000.
                 Autosavetimer.Interval = autsavetimer1 * 1000 * 60
             End If
         End If
@@ -455,8 +454,8 @@ Err_Handler:
                            "This show the percentage of free physical memory available to " & System.Environment.NewLine & _
                            "Windows. This is polled every 500 milliseconds.")
 
-        ElseIf sender_controlname = PanelUsedPageFile.Name Then
-            SetupToolTip(PanelUsedPageFile, _
+        ElseIf sender_controlname = PanelMeterUsedPageFile.Name Then
+            SetupToolTip(PanelMeterUsedPageFile, _
                             "Used Page File", _
                             "Shows the percentage of the page file that is in use. If this percentage is high, " & System.Environment.NewLine & _
                             "consider increasing the size of the page file or adding more physical memory.")

@@ -53,7 +53,7 @@ Partial Public Class frmMain
             If _MousePosition <> New Point(0, 0) And (TextBoxPageFileStatus.Focused = True Or PictureBoxPageFileStatus.Focused = True) Then SetupToolTip(PictureBoxPageFileStatus, "Page File Status", "Microsoft recomments that you page file be 1.5 * the size of your physical memory. Please increase the size of your page file.")
             TextBoxPageFileStatus.Text = "Page File Too Small"
             PictureBoxPageFileStatus.Image = My.Resources.Warning
-        ElseIf mySizeMultiplier >= 1 And mySizeMultiplier <= 1.4 Then
+        ElseIf mySizeMultiplier >= 1 And mySizeMultiplier < 1.5 Then
             If _MousePosition <> New Point(0, 0) And (TextBoxPageFileStatus.Focused = True Or PictureBoxPageFileStatus.Focused = True) Then SetupToolTip(PictureBoxPageFileStatus, "Page File Status", "Microsoft recomments that you page file be 1.5 * the size of your physical memory. Please increase the size of your page file.")
             TextBoxPageFileStatus.Text = "Page File Same as Physical Memory"
             PictureBoxPageFileStatus.Image = My.Resources.Warning

@@ -178,9 +178,9 @@ Partial Public Class frmMain
                                 cLstItem.SubItems.Add(cStrMission)
                         End Select
                     Loop While cXPthNodeIterator.Current.MoveToNext()
-                    cColContacts.Add(New clsContact(cStrCountry, cStrCreatedAt, cStrPlatform, cStrHost, cStrMode, cStrIsland, cStrRequiredBuild, _
-                                                    cStrMission, cStrVMWare, cStrMod, cStrName, cStrState, cStrNumPlayers, cStrIDType, _
-                                                    cStrSignatures, cStrLanguage, cStrUpdatedAt, aStrRules), )
+                    cColContacts.Add(New clsContact(cStrCountry, cStrCreatedAt, "", cStrHost, cStrIDType, cStrIsland, cStrLanguage, _
+                                                    cStrMission, cStrMod, cStrMode, cStrName, cStrPlatform, cStrNumPlayers, cStrPort, _
+                                                    cStrRequiredBuild, cStrState, cStrUpdatedAt, cStrVersion), )
 
                 Loop While cXPthNodeIterator.Current.MoveToNextAttribute()
 
@@ -322,21 +322,25 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The tray icon is hidden first because End terminates the process at once without
-        ' disposing the form. An undisposed NotifyIcon can stay in the tray until the pointer
-        ' passes over it.
-        NotifyIcon1.Visible = False
-        End
         If e.CloseReason = CloseReason.WindowsShutDown Then
             UnregisterHotKey(Handle.ToInt32, 0)
         Else
             If ignoreClose = True Then
+                ' Form1_Closing faded the window out; a close that is cancelled shows it again.
+                Me.Opacity = 1
                 Me.WindowState = FormWindowState.Minimized
                 e.Cancel = True
             Else
                 UnregisterHotKey(Handle.ToInt32, 0)
             End If
 
+        End If
+        ' The tray icon is hidden before End because End terminates the process at once without
+        ' disposing the form. An undisposed NotifyIcon can stay in the tray until the pointer
+        ' passes over it.
+        If Not e.Cancel Then
+            NotifyIcon1.Visible = False
+            End
         End If
 
     End Sub
@@ -351,10 +355,11 @@ Partial Public Class frmMain
         Dim comment As String
         Dim number As Integer
         Dim path As String
+        Dim file As System.IO.StreamWriter = Nothing
         Try
             ' False overwrites any existing server.cfg in the folder named by TextBox1 instead of
             ' appending to it.
-            Dim file As System.IO.StreamWriter = New System.IO.StreamWriter(TextBox1.Text + "\server.cfg", False)
+            file = New System.IO.StreamWriter(TextBox1.Text + "\server.cfg", False)
 
             ' default
             file.WriteLine("   password=" + quote.Text + serverpassword.Text + quote.Text + ";")
@@ -520,8 +525,9 @@ Partial Public Class frmMain
 
 
                         ' An entry with fewer than three "//" fields makes cur(1) or cur(2) throw.
-                        ' The Catch below then shows the error and the rest of server.cfg is not
-                        ' written. Fields after the third are ignored.
+                        ' The Catch below then shows the error, the rest of server.cfg is not
+                        ' written and the server is not restarted. Fields after the third are
+                        ' ignored.
                         Dim cur As String() = RegularExpressions.Regex.Split(text, cverseperator)
 
                         invoke = cur(0)
@@ -558,10 +564,12 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Exit Sub
+        Finally
+            If file IsNot Nothing Then file.Close()
         End Try
 
-        ' This runs outside the Try, so the server is restarted even when writing the
-        ' configuration failed. It then uses whatever server.cfg is on disk at that point.
+        ' Reached only when the whole configuration was written.
         serverrestart()
 
         ' "20" is converted to the Integer timeout in milliseconds. The balloon text comes from

@@ -383,10 +383,11 @@ err_handler:
 
         ' The record is appended with its separator. The list item below repeats the same text
         ' without the separator, so removal can match it.
-        servername = asgerlist + playerID + "//" + playername + "//" + reason + "// Ban Added on: " + form1a.quote.Text + CStr(My.Computer.Clock.LocalTime) + form1a.quote.Text + "<armaregkey>"
+        Dim addedOn As String = CStr(My.Computer.Clock.LocalTime)
+        servername = asgerlist + playerID + "//" + playername + "//" + reason + "// Ban Added on: " + form1a.quote.Text + addedOn + form1a.quote.Text + "<armaregkey>"
         Registry.LocalMachine.CreateSubKey(path).SetValue("banlistsettings", servername)
 
-        ListBox1.Items.Add(playerID + "//" + playername + "//" + reason + "// Ban Added on: " + form1a.quote.Text + CStr(My.Computer.Clock.LocalTime) + form1a.quote.Text)
+        ListBox1.Items.Add(playerID + "//" + playername + "//" + reason + "// Ban Added on: " + form1a.quote.Text + addedOn + form1a.quote.Text)
 
         SaveBasicListFile(ListBox1, TextBox1.Text + "\ban.txt")
         Exit Sub

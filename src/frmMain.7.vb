@@ -148,9 +148,9 @@ oops:
         If L_message <> "False" Then
             L_message = CStr(Registry.LocalMachine.OpenSubKey(strRegister).GetValue("servermessgae"))
             nssn = nssn & "<armaregkey>"
-            ' Replace removes every copy of the message from the registry, while the list below
-            ' loses only one.
-            L_message = Replace(L_message, nssn, "")
+            ' Only the first whole entry goes, as the list below loses only one: the separator
+            ' put in front keeps the ending of another message from matching.
+            L_message = Mid(Replace("<armaregkey>" & L_message, "<armaregkey>" & nssn, "<armaregkey>", 1, 1), 13)
             Registry.LocalMachine.CreateSubKey(strRegister).SetValue("servermessgae", L_message)
         End If
 
@@ -522,7 +522,8 @@ oops:
 oops:
         Err_Handler(True, Err.Number, Err.Description, "Contig(GUI)", "contigLoadBasicListViewFile")
         Err.Clear()
-        Resume Next
+        lvwView.EndUpdate()
+        FileClose(iNum)
     End Sub
     Sub contigSaveBasicListFile(ByVal Listbox As ListBox, ByVal TheList As String)
         On Error GoTo oops

@@ -23,8 +23,8 @@ Partial Public Class frmMain
     Private Sub contigButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles contigButton1.Click
 
         Try
-            ' The user is asked only when a Contig process already exists. Either answer falls
-            ' through and launches another run.
+            ' The user is asked only when a Contig process already exists. Cancel launches no
+            ' other run.
             If isProcessRunning("Contig", False, "") = True Then
                 With New VDialog
                     .Owner = Nothing
@@ -38,6 +38,8 @@ Partial Public Class frmMain
                     .Show()
                     If .Result = MsgBoxResult.Ok Then
                         isProcessRunning("Contig", True, "")
+                    Else
+                        Exit Sub
                     End If
                 End With
             End If
@@ -255,8 +257,9 @@ error_failer:
         screencapFiletype.SelectedIndex = 0
 
         'Autosave
-        CheckBox2.Checked = regGetValue(regpath, "autosavechecked")
+        ' The time is loaded first: checking the box saves the time box's text.
         autosavetime.Text = regGetValue(regpath, "autosavetime")
+        CheckBox2.Checked = regGetValue(regpath, "autosavechecked")
         'Contig
         contigCheckBox1.Checked = regGetValue(regpath, "contigCheck1")
         contigCheckBox2.Checked = regGetValue(regpath, "contigCheck2")
@@ -430,14 +433,15 @@ error_failer:
 #Region " Get set reg "
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         Dim regpath As String = "SOFTWARE\ArMaTeC\ArmaDedicatedServer"
-        ' Checking writes both autosave values at once. Unchecking only stops the timer and writes
-        ' nothing, so the stored value stays "True" until savesettings runs.
+        ' Checking writes both autosave values at once. Unchecking stops the timer and stores the
+        ' unchecked state.
         If CheckBox2.Checked = True Then
             Autosavetimer.Enabled = True
             regSetValue(regpath, "autosavechecked", CheckBox2.Checked)
             regSetValue(regpath, "autosavetime", autosavetime.Text)
         Else
             Autosavetimer.Enabled = False
+            regSetValue(regpath, "autosavechecked", CheckBox2.Checked)
         End If
 
     End Sub

@@ -199,6 +199,8 @@ Err_Handler:
         lPos1 = InStr(1, TestAddress, ".", CompareMethod.Text)
         lPos2 = InStr(lPos1 + 1, TestAddress, ".", CompareMethod.Text)
         lPos3 = InStr(lPos2 + 1, TestAddress, ".", CompareMethod.Text)
+        ' Fewer than three dots fails the test.
+        If lPos1 = 0 Or lPos2 = 0 Or lPos3 = 0 Then Exit Function
         ' A fourth dot fails the test.
         If InStr(lPos3 + 1, TestAddress, ".", CompareMethod.Text) <> 0 Then Exit Function
         lNum = Val(Strings.Left(TestAddress, lPos1 - 1))
@@ -231,9 +233,8 @@ Err_Handler:
             addy = "http://www.whatismyip.com/automation/n09230945.asp"
             WebBrowser6.Navigate(addy)
             docip = WebBrowser6.DocumentText
-            ' The loop ends only when the whole page text is a dotted address that IsIP accepts.
-            ' Any other reply keeps it polling.
-            Do Until IsIP(docip) = True
+            ' The loop waits for the page text; the test below then shows it or "Not found".
+            Do Until docip <> ""
                 docip = WebBrowser6.DocumentText
                 Application.DoEvents()
             Loop

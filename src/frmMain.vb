@@ -216,7 +216,7 @@ Partial Public Class frmMain
 (ByVal hWnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
 
     'System tray code
-    Public Declare Auto Function SystemParametersInfo Lib "User32.dll" Alias "SystemParametersInfo" (ByVal uiAction As System.Int16, ByVal uiParam As System.Int16, ByVal pvParam As System.Int16, ByVal WinIni As System.Int16) As System.Boolean
+    Public Declare Auto Function SystemParametersInfo Lib "User32.dll" Alias "SystemParametersInfo" (ByVal uiAction As System.Int16, ByVal uiParam As System.Int16, ByRef pvParam As System.Int32, ByVal WinIni As System.Int16) As System.Boolean
     ''' <summary>
     ''' With bRevert False this returns a handle to the window's own modifiable copy of the
     ''' system menu. Passing True resets the menu to the default and gives no handle to edit, so

@@ -62,6 +62,16 @@ Public Class ServerCheckTests
         Ui.Run(Sub() CallMember(frm, "servinfobutLoad_Click", frm, EventArgs.Empty))
         Assert.Equal("Delta Server,Bravo Server", Column(frm.lvwServices, 10))
         Assert.Equal("ArmA Server Number 1 of 2.", Ui.Run(Function() frm.servinfolblContactNum.Text))
+        ' Joining a row whose host is not among the loaded servers does nothing and leaves the list usable.
+        Ui.Run(Sub()
+                   Dim row = frm.lvwServices.Items(0)
+                   row.SubItems(4).Text = "10.9.9.9"
+                   row.Selected = True
+                   CallMember(frm, "DedToolStripMenuItem_Click", frm, EventArgs.Empty)
+               End Sub)
+        Assert.True(Ui.Run(Function() frm.lvwServices.Enabled))
+        ' The public address check takes dotted quads only.
+        Assert.Equal({True, False, False}, Ui.Run(Function() {frm.IsIP("127.0.0.1"), frm.IsIP(""), frm.IsIP("1.2")}))
     End Sub
 
     <Fact>

@@ -20,7 +20,7 @@ Public Class ServerTests
         Press(frm, "butinsertfilecheck_Click", "AddOns\rocks.pbo")
         Press(frm, "butinsertmission_Click", "MP13FLAGFIGHT2.SARA", "1", "2")
         Press(frm, "butinsertmission_Click", "MP01COOP.SARA", "", "")
-        Press(frm, "butinsertmain_Click", "Welcome")
+        Press(frm, "butinsertmain_Click", "Welcome and Have fun")
         Press(frm, "butinsertmain_Click", "Have fun")
         Ui.Run(Sub()
                    frm.ServerModSelectionload(frm.ListViewservermods)
@@ -65,6 +65,7 @@ Public Class ServerTests
         Assert.DoesNotContain("MP01COOP.SARA//0//0", Items(again.ListBoxservmiss))
         Assert.Equal(Items(frm.servermessgae), Items(again.servermessgae))
         Assert.DoesNotContain("Have fun", Items(again.servermessgae))
+        Assert.Contains("Welcome and Have fun", Items(again.servermessgae))
         Assert.Contains("@listmod", Ui.Run(Function() again.servermods.Text))
         Assert.True(Ui.Run(Function() again.ListViewspmods.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "@listmod").Checked))
         Ui.Run(Sub() again.Dispose())
@@ -125,6 +126,21 @@ Public Class ServerTests
             Assert.Contains("@startmod", mods)
             Assert.Equal("-server -config=server.cfg -port=2302 -mod=" & mods, File.ReadAllText(cmdline).TrimEnd)
         Finally
+            For Each server In Process.GetProcessesByName("arma_server")
+                server.Kill()
+            Next
+        End Try
+        ' A mission entry with fewer than three fields stops the config: the server is not started.
+        File.Delete(cmdline)
+        Dim key = Registry.LocalMachine.CreateSubKey("SOFTWARE\AlvaTro\ArmaDedicatedServer")
+        Dim missions As String = CStr(key.GetValue("Missions"))
+        key.SetValue("Missions", missions & "MPBROKEN.SARA<armaregkey>")
+        Try
+            Press(frm, "btnstart_Click")
+            Ui.Pump(2000)
+            Assert.False(File.Exists(cmdline))
+        Finally
+            key.SetValue("Missions", missions)
             For Each server In Process.GetProcessesByName("arma_server")
                 server.Kill()
             Next

@@ -29,6 +29,27 @@ Public Class SettingsTests
                    frm.loadsettings()
                End Sub)
         Assert.Equal(New Object() {"Kept Server", "33", True, 5, "Keeper", True, "4096000"}, boxes())
+        ' Autosave stored as on comes back with its time; a time that is no number of minutes
+        ' leaves the autosave interval as it was.
+        Ui.Run(Sub()
+                   frm.CheckBox2.Checked = True
+                   frm.autosavetime.Text = "7"
+                   frm.savesettings()
+                   frm.CheckBox2.Checked = False
+                   frm.autosavetime.Text = ""
+                   Registry.LocalMachine.CreateSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer").SetValue("autosavechecked", "True")
+                   frm.loadsettings()
+               End Sub)
+        Assert.Equal(New Object() {True, "7"}, Ui.Run(Function() New Object() {frm.CheckBox2.Checked, frm.autosavetime.Text}))
+        Dim interval As Integer = Ui.Run(Function() frm.Autosavetimer.Interval)
+        For Each minutes In {"soon", "0", "99999"}
+            Ui.Run(Sub()
+                       frm.autosavetime.Text = minutes
+                       CallMember(frm, "Timer2_Tick", frm, EventArgs.Empty)
+                   End Sub)
+        Next
+        Assert.Equal(interval, Ui.Run(Function() frm.Autosavetimer.Interval))
+        Ui.Run(Sub() frm.autosavetime.Text = "7")
     End Sub
 
     <Fact>
@@ -121,5 +142,10 @@ Public Class SettingsTests
         Click(frm, "cmnuExit_Click", "Cancel")
         Assert.Contains(Ui.Dialogs, Function(d) d.Contains("Would you like to exit."))
         Assert.True(Ui.Run(Function() frm.Visible))
+        ' Closing the window minimizes it instead.
+        Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Ui.Run(Sub() CallMember(frm, "Form1_FormClosing", frm, closing))
+        Assert.True(closing.Cancel)
+        Ui.Run(Sub() frm.WindowState = FormWindowState.Normal)
     End Sub
 End Class

@@ -3,7 +3,7 @@ Public Class StartupTests
     Public Sub StartUpRunsToItsEndAndImportsTheDefaults()
         Dim frm = MainForm()
         Assert.True(Ui.Run(Function() CBool(Member(frm, "_Initialized"))))
-        Assert.True(Ui.ErrorDialogs().Count = 0, String.Join(vbLf, Ui.ErrorDialogs()))
+        Assert.True(StartupErrors.Count = 0, String.Join(vbLf, StartupErrors))
         ' First boot imports the default settings script and leaves its marker file.
         Assert.True(Ui.WaitFor(Function() File.Exists(Path.Combine(StartupPath, "removemetoreset.settings"))))
         Dim settings = Registry.LocalMachine.OpenSubKey("SOFTWARE\ArMaTeC\ArmaDedicatedServer")

@@ -27,12 +27,17 @@ Public Module TestEnvironment
                                      End Function)
         ' Form1_Load leaves its loading threads (settings, lists, system figures) running; they
         ' set the controls a test is about to change, so the first show waits for them.
-        If shown AndAlso Not _loaded Then Ui.Pump(3000)
+        If shown AndAlso Not _loaded Then
+            Ui.Pump(3000)
+            StartupErrors = Ui.ErrorDialogs()
+        End If
         _loaded = True
         Return main
     End Function
 
     Private _loaded As Boolean
+    ''' <summary>The error dialogs shown while the main window first loaded, whichever test showed it.</summary>
+    Public Property StartupErrors As List(Of String)
 
     Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
 

@@ -53,9 +53,14 @@ int GlobalMemoryStatusEx(MEMORYSTATUSEX *m) {
 /* Linux keeps no working-set limit to trim; the call succeeds. */
 int SetProcessWorkingSetSize(void *process, int min, int max) { return 1; }
 
-/* SPI_GETLOWPOWERACTIVE and SPI_GETPOWEROFFACTIVE: the call succeeds for these two actions. */
-int SystemParametersInfo(short action, short uiParam, short pvParam, short winIni) { return action == 83 || action == 84; }
-int SystemParametersInfoW(short action, short uiParam, short pvParam, short winIni) { return SystemParametersInfo(action, uiParam, pvParam, winIni); }
+/* SPI_GETLOWPOWERACTIVE and SPI_GETPOWEROFFACTIVE: the call succeeds for these two actions and
+   writes through pvParam that no screen saver power phase is active (Xvfb has none). */
+int SystemParametersInfo(short action, short uiParam, int *pvParam, short winIni) {
+    if (action != 83 && action != 84) return 0;
+    *pvParam = 0;
+    return 1;
+}
+int SystemParametersInfoW(short action, short uiParam, int *pvParam, short winIni) { return SystemParametersInfo(action, uiParam, pvParam, winIni); }
 
 /* A Windows hot key has no way into the window procedure here; registering succeeds. */
 int RegisterHotKey(void *hwnd, int id, int modifiers, int vk) { return 1; }
