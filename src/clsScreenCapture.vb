@@ -44,18 +44,18 @@ Public Class clsScreenCapture
                 s = System.Text.Encoding.ASCII.GetString(value)
 
             ' BitConverter reads in the machine's byte order and throws if value holds fewer bytes
-            ' than the read needs: 2 here, 4 for the Int32 and Single cases.
+            ' than the read needs: 2 here, 4 for the 32-bit cases and 8 for the fractions.
             Case 3
                 ' 16-bit unsigned integer
-                s = BitConverter.ToInt16(value, 0)
+                s = BitConverter.ToUInt16(value, 0)
 
             Case 4
                 ' 32-bit unsigned integer
-                s = BitConverter.ToInt32(value, 0)
+                s = BitConverter.ToUInt32(value, 0)
 
             Case 5
-                ' fraction (2 x 32-bit)
-                s = BitConverter.ToInt32(value, 0)
+                ' fraction (2 x 32-bit): numerator/denominator
+                s = BitConverter.ToUInt32(value, 0) & "/" & BitConverter.ToUInt32(value, 4)
 
             Case 6
                 ' byte array
@@ -66,13 +66,17 @@ Public Class clsScreenCapture
 
             Case 8
                 ' short array
-                s = System.Text.Encoding.ASCII.GetString(value)
+                Dim shorts(value.Length \ 2 - 1) As Short
+                Buffer.BlockCopy(value, 0, shorts, 0, shorts.Length * 2)
+                s = String.Join(" ", shorts)
 
             Case 9
-                s = BitConverter.ToSingle(value, 0)
+                ' 32-bit signed integer
+                s = BitConverter.ToInt32(value, 0)
 
             Case 10
-                s = BitConverter.ToSingle(value, 0)
+                ' signed fraction (2 x 32-bit): numerator/denominator
+                s = BitConverter.ToInt32(value, 0) & "/" & BitConverter.ToInt32(value, 4)
 
         End Select
 
@@ -543,6 +547,7 @@ Public Structure RECT
         ' Copy the screen area onto the bitmap
         Dim gfxBmp As Graphics = Graphics.FromImage(bmp)
         gfxBmp.CopyFromScreen(windowRect.left, windowRect.top, 0, 0, New Size(width, height))
+        gfxBmp.Dispose()
 
         ' Return the bitmap
         Return bmp

@@ -12,9 +12,13 @@ Public Class screencapgrab
     Private Sub Form3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         ' A click after a region exists shows the clean screenshot again, erasing the old
         ' rectangle.
+        ' The press starts a drag from this point.
+        startPos = e.Location
         If frmMain.screencapimage.regionDrawn Then
+            Dim oldImg As Bitmap = img
             img = frmMain.screencapimage.img.Clone
             Me.BackgroundImage = img
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Me.Invalidate()
             Application.DoEvents()
         End If
@@ -28,6 +32,7 @@ Public Class screencapgrab
 
             ' A fresh copy of the screenshot on each move keeps only the latest rectangle. Start
             ' (100,50) with pointer at (40,80) gives a region at (40,50) sized 60x30.
+            Dim oldImg As Bitmap = img
             img = frmMain.screencapimage.img.Clone
             Dim g As Graphics = Graphics.FromImage(img)
             Dim myBrush As New SolidBrush(Color.Black)
@@ -49,7 +54,11 @@ Public Class screencapgrab
                 g.DrawRectangle(p, New Rectangle(e.X, e.Y, (startPos.X - e.X), (startPos.Y - e.Y)))
                 frmMain.screencapimage.boundsRect = New Rectangle(e.X, e.Y, (startPos.X - e.X), (startPos.Y - e.Y))
             End If
+            g.Dispose()
+            p.Dispose()
+            myBrush.Dispose()
             Me.BackgroundImage = img
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Me.Invalidate()
             Application.DoEvents()
             frmMain.screencapimage.regionDrawn = True

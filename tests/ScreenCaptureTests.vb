@@ -41,6 +41,37 @@ Public Class ScreenCaptureTests
         Assert.EndsWith(".Jpeg", windowShot)
         Assert.Equal(New Byte() {&HFF, &HD8}, File.ReadAllBytes(windowShot).Take(2).ToArray)
         Assert.Equal(Ui.Run(Function() frm.Size), SavedSize(windowShot))
+
+        ' Region: the first press freezes the screen, a drag marks the region, the second press saves it.
+        Ui.Run(Sub()
+                   frm.screencaprb3.Checked = True
+                   frm.screencapFiletype.SelectedItem = "Png"
+               End Sub)
+        PressPrintScreen(frm)
+        Ui.Pump(300)
+        Ui.Run(Sub()
+                   ' The drag ends where the pointer stands, so a move of the real pointer marks the same region.
+                   Dim grab = My.MyProject.Forms.screencapgrab
+                   Dim ending As Point = grab.PointToClient(Cursor.Position)
+                   CallMember(grab, "Form3_MouseDown", grab, New MouseEventArgs(MouseButtons.Left, 1, ending.X - 60, ending.Y - 30, 0))
+                   CallMember(grab, "Form3_MouseMove", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
+                   CallMember(grab, "Form3_MouseUp", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
+               End Sub)
+        Dim regionShot As String = PressPrintScreen(frm)
+        Assert.NotEqual(windowShot, regionShot)
+        ' The saved area starts one pixel inside the marked rectangle.
+        Assert.Equal(New Size(59, 29), SavedSize(regionShot))
+    End Sub
+
+    <Fact>
+    Public Sub ImageTagValuesReadAsTheirTypes()
+        Dim sc As New clsScreenCapture
+        Dim bytes = Function(values() As Integer) values.SelectMany(Function(v) BitConverter.GetBytes(v)).ToArray
+        Assert.Equal("1/250", sc.Convert_Property_Value(bytes({1, 250}), "5"))
+        Assert.Equal("-1/3", sc.Convert_Property_Value(bytes({-1, 3}), "10"))
+        Assert.Equal("-7", sc.Convert_Property_Value(bytes({-7}), "9"))
+        Assert.Equal("40000", sc.Convert_Property_Value(BitConverter.GetBytes(CUShort(40000)), "3"))
+        Assert.Equal("1 -2", sc.Convert_Property_Value(BitConverter.GetBytes(1S).Concat(BitConverter.GetBytes(-2S)).ToArray, "8"))
     End Sub
 
     <Fact>
