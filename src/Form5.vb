@@ -9,10 +9,20 @@ Public Class Form5
         _t1 = Nothing
         _t1 = New Thread(AddressOf RecurseFolder)
         _t1.Name = "directory scan"
-        _t1.Start()
+        ' The folder is read here, on the window's thread, and handed to the scan.
+        _t1.Start(txtFolder.Text)
     End Sub
-    Private Sub RecurseFolder()
-        MessageBox.Show(ScanDirectory(New DirectoryInfo(txtFolder.Text)).ToString() + " lines of code exist", "result", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    Private Sub RecurseFolder(ByVal folder As Object)
+        Try
+            MessageBox.Show(ScanDirectory(New DirectoryInfo(CStr(folder))).ToString() + " lines of code exist", "result", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "result", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Me.Invoke(Sub()
+                          cmdRun.Enabled = True
+                          cmdRun.Text = "run"
+                      End Sub)
+        End Try
     End Sub
     Public Function ScanDirectory(ByVal Directory As DirectoryInfo) As Integer
         Dim count As Integer = 0
@@ -24,7 +34,7 @@ Public Class Form5
 
         For Each file As FileInfo In Directory.GetFiles("*.vb")
             If file.Name = "AssemblyInfo.vb" Then Continue For
-            Dim s As String = file.OpenText.ReadToEnd
+            Dim s As String = IO.File.ReadAllText(file.FullName)
             ' Splitting on line feed leaves a trailing carriage return, which Trim removes.
             Dim lines() As String = s.Split(Chr(10))
             For Each line As String In lines
