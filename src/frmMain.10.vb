@@ -178,11 +178,11 @@ Err_Handler:
                     Case 6
                         Select Case Environment.OSVersion.Version.Minor
                             Case 0
-                                Return "Windows Vista Ultimate " & Environment.OSVersion.ServicePack & ""
+                                Return "Windows Vista " & Environment.OSVersion.ServicePack & ""
                             Case 1
-                                Return "Windows Vista " & Environment.OSVersion.ServicePack & ""
+                                Return "Windows 7 " & Environment.OSVersion.ServicePack & ""
                             Case 2
-                                Return "Windows Vista " & Environment.OSVersion.ServicePack & ""
+                                Return "Windows 8 " & Environment.OSVersion.ServicePack & ""
                         End Select
                     Case Else
                         Return "Unknown " & Environment.OSVersion.ServicePack & ""
@@ -231,9 +231,8 @@ Err_Handler:
                 ' 100,000,000.00 in en-US.
                 child.Text = "Speed: " & n.Speed.ToString("N") & " bytes"
                 parent.Nodes.Add(child)
-                ' These two details appear only when the version text contains XP, which is NT
-                ' major 5, minor 1.
-                If nWindowsVersion.ToString.Contains("XP") Then
+                ' These two details are given from XP (NT 5.1) on.
+                If Environment.OSVersion.Version >= New Version(5, 1) Then
                     child = New TreeNode()
                     child.Text = "Receive Only: " & n.IsReceiveOnly.ToString()
                     parent.Nodes.Add(child)

@@ -429,7 +429,7 @@ err_:
     End Sub
 
     Private Sub btnpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpath.Click
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' Setting the text also re-runs the BattlEye check in TextBox1_TextChanged.
         TextBox1.Text = FolderBrowserDialog1.SelectedPath
     End Sub

@@ -675,15 +675,15 @@ Partial Public Class frmMain
 
                 ' Values of 1e9 and above also fall in this range, but the earlier case has
                 ' already taken them.
-                Case 1048576 To 1073741823
+                Case 1000000 To 999999999
                     myNumber = hertz / 1000000
                     Return FormatNumber(myNumber, 2) & " MHz"
 
-                Case 1024 To 1048575
+                Case 1000 To 999999
                     myNumber = hertz / 1000
                     Return FormatNumber(myNumber, 2) & " KHz"
 
-                Case 0 To 1023
+                Case 0 To 999
                     myNumber = hertz
                     Return FormatNumber(myNumber, 0) & " Hz"
 

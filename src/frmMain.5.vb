@@ -254,7 +254,7 @@ Partial Public Class frmMain
                             Case "dedicated"
                                 cStrDedicated = cXPthNodeIterator.Current.Value
                                 cLstItem.SubItems.Add(cStrDedicated)
-                            Case "id type"
+                            Case "id-type"
                                 cStrIDType = cXPthNodeIterator.Current.Value
                                 cLstItem.SubItems.Add(cStrIDType)
                             Case "island"

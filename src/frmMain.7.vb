@@ -464,9 +464,8 @@ oops:
 
     Private Sub contigButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles contigButton3.Click
         On Error GoTo oops
-        ' The dialog result is not checked. FolderBrowserDialog keeps its last SelectedPath after
-        ' a cancel, so the empty check below only catches a cancel when no folder was ever chosen.
-        contigFolderBrowserDialog1.ShowDialog()
+        ' A cancel adds nothing: FolderBrowserDialog keeps its last SelectedPath after a cancel.
+        If contigFolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         contigTextBox1.Text = contigFolderBrowserDialog1.SelectedPath
 
         If contigTextBox1.Text = "" Then
@@ -505,9 +504,8 @@ oops:
             .BeginUpdate()
             FileOpen(iNum, sFileName, OpenMode.Input)
             Do While Not EOF(iNum)
-                ' Input reads one comma- or line-delimited field, so a path holding a comma comes
-                ' back as separate items.
-                Input(iNum, sBuff)
+                ' Each entry is one whole line, as contigSaveBasicListFile writes it.
+                sBuff = LineInput(iNum)
                 ' Only the text before the first Chr(30) separator is kept for each entry.
                 sList = Split(sBuff, Chr(30))
 

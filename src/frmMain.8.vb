@@ -455,7 +455,9 @@ error_failer:
         ' Each call sleeps 10 ms on the UI thread. loadsettings makes 58 reads and savesettings 59
         ' writes, so each adds roughly 0.6 s.
         Threading.Thread.Sleep(10)
-        My.Computer.Registry.LocalMachine.CreateSubKey(regpath).SetValue(regkey, value)
+        Using key = My.Computer.Registry.LocalMachine.CreateSubKey(regpath)
+            key.SetValue(regkey, value)
+        End Using
     End Sub
 
     Private Function regGetValue(ByVal regpath As String, ByVal regkey As String) As String
@@ -463,8 +465,10 @@ error_failer:
         ' OpenSubKey returns Nothing when the key does not exist, so this line throws and the
         ' caller's handler skips that setting. A missing value name returns Nothing, which reaches
         ' the controls as False, empty text or 0.
-        Dim regreturn As String = My.Computer.Registry.LocalMachine.OpenSubKey(regpath).GetValue(regkey)
-        Return regreturn
+        Using key = My.Computer.Registry.LocalMachine.OpenSubKey(regpath)
+            Dim regreturn As String = key.GetValue(regkey)
+            Return regreturn
+        End Using
     End Function
 #End Region
 End Class

@@ -295,7 +295,7 @@ Err_Handler:
         maxguarentpackets.Text = "512"
         maxnonguarentpackets.Text = "192"
         serverBWmax.Text = "8192000"
-        serverBWmaxOver.Text = "16348000"
+        serverBWmaxOver.Text = "16384000"
         MinErrorSend.Text = "0.008"
         MaxCustomFileSize.Text = "350000"
 
@@ -408,7 +408,7 @@ Err_Handler:
 
     Private Sub createbakup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles createbakup.Click
         On Error GoTo Err_Handler
-        Me.FB.ShowDialog()
+        If Me.FB.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim sFilePath As String
         sFilePath = FB.SelectedPath
         Dim sCmdLine As String
