@@ -533,7 +533,7 @@ Partial Class frmMain
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.Label55 = New Dedicated_Server_ArmA.lbDotMatrix
         Me.CurrentConfig1 = New Dedicated_Server_ArmA.CurrentConfig()
-        Me.SERVICES1 = New Dedicated_Server_ArmA.sERVICES()
+        Me.SERVICES1 = New Dedicated_Server_ArmA.Services()
         Me.Button6 = New System.Windows.Forms.Button
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()

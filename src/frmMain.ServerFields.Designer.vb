@@ -55,7 +55,7 @@ Partial Class frmMain
     Friend WithEvents VonQuality As System.Windows.Forms.TrackBar
     Friend WithEvents TabPage27 As System.Windows.Forms.TabPage
     Friend WithEvents Panel24 As System.Windows.Forms.Panel
-    Friend WithEvents SERVICES1 As Dedicated_Server_ArmA.sERVICES
+    Friend WithEvents SERVICES1 As Dedicated_Server_ArmA.Services
 
     Private IpEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(Environment.MachineName)
     Private dtBootTime As DateTime = Nothing

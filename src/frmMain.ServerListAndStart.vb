@@ -56,7 +56,7 @@ Partial Public Class frmMain
     ''' then 1 before each later field. Inserting or removing a rule element shifts every field read
     ''' after it.
     ''' </summary>
-    Private Function loadArmAXml343434(ByVal iFileName As String) As Boolean
+    Private Function loadArmAMonitorXml(ByVal iFileName As String) As Boolean
         Dim cXmlDocument As XmlDocument = New XmlDocument()
         cColContacts = New Collection()
         armacountry.Text = ""

@@ -4,7 +4,7 @@ Imports System.ServiceProcess
 ''' The services page: the machine's services with their state, read from the service manager
 ''' when the page is created. Where the service manager can't be read, the list says so.
 ''' </summary>
-Public Class sERVICES
+Public Class Services
     Inherits UserControl
 
     Friend WithEvents ListViewServices As ListView
