@@ -10,8 +10,7 @@ Public Class clsImg
     ''' </summary>
     Public Property img() As Image
         Get
-            Dim tmp = _img
-            Return tmp
+            Return _img
         End Get
         Set(ByVal value As Image)
             _img = value
@@ -24,8 +23,7 @@ Public Class clsImg
     ''' </summary>
     Public Property boundsRect() As Rectangle
         Get
-            Dim tmp = _boundsRect
-            Return tmp
+            Return _boundsRect
         End Get
         Set(ByVal value As Rectangle)
             _boundsRect = value
@@ -35,8 +33,7 @@ Public Class clsImg
 
     Public Property regionDrawn() As Boolean
         Get
-            Dim tmp = _regionDrawn
-            Return tmp
+            Return _regionDrawn
         End Get
         Set(ByVal value As Boolean)
             _regionDrawn = value
@@ -45,8 +42,7 @@ Public Class clsImg
 
     Public Property f2Open() As Boolean
         Get
-            Dim tmp = _f2Open
-            Return tmp
+            Return _f2Open
         End Get
         Set(ByVal value As Boolean)
             _f2Open = value

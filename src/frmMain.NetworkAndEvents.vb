@@ -135,8 +135,7 @@ Err_Handler:
     ''' </summary>
     Public Shared ReadOnly Property nWindowsVersion() As String
         Get
-            Dim strWinVersion As String = GetOSVersion()
-            Return strWinVersion
+            Return GetOSVersion()
         End Get
     End Property
 

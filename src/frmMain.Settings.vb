@@ -466,8 +466,7 @@ error_failer:
         ' caller's handler skips that setting. A missing value name returns Nothing, which reaches
         ' the controls as False, empty text or 0.
         Using key = My.Computer.Registry.LocalMachine.OpenSubKey(regpath)
-            Dim regreturn As String = key.GetValue(regkey)
-            Return regreturn
+            Return key.GetValue(regkey)
         End Using
     End Function
 #End Region

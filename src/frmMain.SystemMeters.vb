@@ -436,15 +436,15 @@ Partial Public Class frmMain
 
         ' Place control into framework element.
         If TypeOf myControl Is Panel Then
-            myFrameworkElement = DirectCast(myControl, Panel)
+            myFrameworkElement = myControl
         ElseIf TypeOf myControl Is PictureBox Then
-            myFrameworkElement = DirectCast(myControl, PictureBox)
+            myFrameworkElement = myControl
         ElseIf TypeOf myControl Is TextBox Then
-            myFrameworkElement = DirectCast(myControl, TextBox)
+            myFrameworkElement = myControl
         ElseIf TypeOf myControl Is CheckBox Then
-            myFrameworkElement = DirectCast(myControl, CheckBox)
+            myFrameworkElement = myControl
         ElseIf TypeOf myControl Is Button Then
-            myFrameworkElement = DirectCast(myControl, Button)
+            myFrameworkElement = myControl
         End If
 
         ' ToolTip1 is shared by every control, so the title and delays set here apply to all of

@@ -33,8 +33,8 @@ Err_Handler:
     End Sub
     Private Sub tmrStatus_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrStatus.Tick
         On Error GoTo Err_Handler
-        SystemParametersInfo(83, 0, mblnStandBy, 0)
-        SystemParametersInfo(84, 0, mblnOff, 0)
+        SystemParametersInfo(SPI_GETLOWPOWERACTIVE, 0, mblnStandBy, 0)
+        SystemParametersInfo(SPI_GETPOWEROFFACTIVE, 0, mblnOff, 0)
         Exit Sub
 Err_Handler:
         Call Err_Handler(True, CStr(Err.Number), Err.Description, "ArmA Dedicated server(GUI)", "Button2_Click")
