@@ -224,7 +224,7 @@ oops:
         ' The flag stays False until the load below has finished, so ItemChecked events raised
         ' while it ticks saved mods do not rewrite the registry from a half-restored selection.
         If servermodchecked = True Then
-            ListViewservermo()
+            ServerModSelectionSave()
         End If
     End Sub
     Public Function loadservermodsfromreg(Optional ByVal nssn As String = "") As Boolean
@@ -274,7 +274,7 @@ oops:
 
         ' The registry value is rebuilt from the checked items, so a saved name with no matching
         ' item is dropped here.
-        ListViewservermo()
+        ServerModSelectionSave()
 
         servermodchecked = True
 
@@ -284,7 +284,7 @@ oops:
         Err_Handler(True, Err.Number, Err.Description, "ArmA Dedicated server(GUI)", "loadservermodsfromreg")
         Err.Clear()
     End Function
-    Private Sub ListViewservermo()
+    Private Sub ServerModSelectionSave()
         Try
             Dim li As ListViewItem
             Dim strregmisp As String
@@ -333,7 +333,7 @@ oops:
     Public Sub ListViewClientmods_CheckSelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewspmods.ItemChecked
         ' Same guard as the server list: off until loadClientmodsfromreg has restored the checks.
         If Clientmodchecked = True Then
-            ListViewClientmo()
+            ClientModSelectionSave()
         End If
     End Sub
     Public Function loadClientmodsfromreg(Optional ByVal nssn As String = "") As Boolean
@@ -378,7 +378,7 @@ oops:
         End If
 
         ' Rewrites DirectPlayusermods from the checks, dropping saved names with no matching item.
-        ListViewClientmo()
+        ClientModSelectionSave()
 
         Clientmodchecked = True
 
@@ -389,7 +389,7 @@ oops:
         Err.Clear()
     End Function
 
-    Private Sub ListViewClientmo()
+    Private Sub ClientModSelectionSave()
         Try
             Dim li As ListViewItem
             Dim strregmisp As String

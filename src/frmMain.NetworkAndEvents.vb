@@ -417,7 +417,7 @@ Err_Handler:
                 Toruk.Close()
                 ' Style 2 runs the script minimised with focus. The script, not this tool,
                 ' launches the server, hence the Exit Sub.
-                Shell(TextBox1.Text + "\restart.bat", 2)
+                Shell(TextBox1.Text + "\restart.bat", AppWinStyle.MinimizedFocus)
                 Exit Sub
             Else
                 If Invisableserver.Checked = True Then

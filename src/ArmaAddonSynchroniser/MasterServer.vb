@@ -43,9 +43,9 @@ Public Class MasterServer
         Dim receivedata As Byte() = New Byte(4) {}
         Dim receivedLength As Integer = 0
         Dim structPos As Integer = 0
-        Dim flag1 As Boolean = False
-        Dim flag2 As Boolean = False
-        Dim flag3 As Boolean = False
+        Dim replyReceived As Boolean = False
+        Dim listEnded As Boolean = False
+        Dim endpointFailed As Boolean = False
         Dim ipConverted As String = ""
         Dim serverPort As Integer = 0
         Dim server(1) As Object
@@ -76,15 +76,15 @@ Public Class MasterServer
             sock.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, 1000)
             ' Connecting the UDP socket fixes the remote end, so Send needs no address.
             sock.Connect(New IPEndPoint(master, 28910))
-            Dim testTemp As String = "0.0.0.0:0"
+            Dim startAddress As String = "0.0.0.0:0"
             Do Until loopFlag = False
                 Debug.Print(loopFlag)
-                Dim sendByteArray As Byte() = New Byte(4 + text.GetByteCount(testTemp) + text.GetByteCount(pFilter)) {}
+                Dim sendByteArray As Byte() = New Byte(4 + text.GetByteCount(startAddress) + text.GetByteCount(pFilter)) {}
 
                 sendByteArray(0) = 49 'set the first bit to a string request
                 sendByteArray(1) = 255 'command to send which server to star from query
                 ' The NUL written after the start address separates it from the filter text.
-                text.GetBytes(testTemp & ChrW(0) & pFilter, 0, text.GetByteCount(testTemp & ChrW(0) & pFilter), sendByteArray, 2)
+                text.GetBytes(startAddress & ChrW(0) & pFilter, 0, text.GetByteCount(startAddress & ChrW(0) & pFilter), sendByteArray, 2)
                 sock.Send(sendByteArray)
                 Dim pRemoteIPEndPoint As EndPoint = New IPEndPoint(0, 0)
                 receivedLength = 0
@@ -93,11 +93,11 @@ Public Class MasterServer
                     ' Only the second reply is parsed. If this call times out, the first reply's
                     ' length and data stay in place.
                     receivedLength = sock.ReceiveFrom(data, pRemoteIPEndPoint)
-                    Debug.Print("flag1 = True" & receivedLength.ToString())
-                    flag1 = True
+                    Debug.Print("replyReceived = True" & receivedLength.ToString())
+                    replyReceived = True
                 Catch
-                    Debug.Print("flag1 = False")
-                    flag1 = False
+                    Debug.Print("replyReceived = False")
+                    replyReceived = False
                 End Try
                 ' The first six bytes of the reply are skipped.
                 structPos = 6
@@ -121,14 +121,14 @@ Public Class MasterServer
                         ' One endpoint object is reused, so its text is copied into the row.
                         tempIPEndPoint.Address = serverAddress
                         tempIPEndPoint.Port = serverPort
-                        flag3 = False
-                        Debug.Print("flag3 = False")
+                        endpointFailed = False
+                        Debug.Print("endpointFailed = False")
                     Catch
-                        flag3 = True
-                        Debug.Print("flag3 = true")
+                        endpointFailed = True
+                        Debug.Print("endpointFailed = true")
                     End Try
-                    ' True flag3 is an exit condition
-                    loopFlag = flag3
+                    ' True endpointFailed is an exit condition
+                    loopFlag = endpointFailed
                     If loopFlag = False Then
                         'reset loopflag and move to a new class function (e.g. check for server validity) from here
                         loopFlag = ipConverted = "0.0.0.0"
@@ -149,17 +149,17 @@ Public Class MasterServer
                     loopTotal = loopTotal + 1
                     Debug.Print(data.Length & " s1: " & ipConverted.ToString & " i4: " & loopTotal.ToString)
                 Loop
-                testTemp = ipConverted & ":" & serverPort
+                startAddress = ipConverted & ":" & serverPort
                 loopTotal = 0
-                loopFlag = testTemp <> "0.0.0.0:0"
+                loopFlag = startAddress <> "0.0.0.0:0"
                 If loopFlag = False Then
                     'exit condition for second loop
-                    flag2 = True
-                    Debug.Print("flag2 = True")
+                    listEnded = True
+                    Debug.Print("listEnded = True")
                 End If
-                ' This replaces the value set above, so the scan ends only once flag2 is set.
-                loopFlag = Not flag2
-                Debug.Print("flag4 = " & loopFlag)
+                ' This replaces the value set above, so the scan ends only once listEnded is set.
+                loopFlag = Not listEnded
+                Debug.Print("loopFlag = " & loopFlag)
             Loop
             serverCount = server_count
             Return pAddresses

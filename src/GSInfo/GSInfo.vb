@@ -64,7 +64,7 @@ Public Class GSInfo
         End Get
     End Property
     Private msv_battleye As String
-    Private msssplayer_ As String
+    Private mplayer_ As String
     Private mscore_ As String
     Private mdifficulty As String
     Private mlanguage As String
@@ -143,10 +143,10 @@ Public Class GSInfo
     End Property
     Public ReadOnly Property player_() As String
         Get
-            If msssplayer_ = "" Then
+            If mplayer_ = "" Then
                 Return "No player_ loaded"
             Else
-                Return msssplayer_
+                Return mplayer_
             End If
         End Get
     End Property
@@ -438,7 +438,7 @@ Public Class GSInfo
         ' These start empty so their getters report their placeholder text until a reply sets
         ' them.
         msv_battleye = ""
-        msssplayer_ = ""
+        mplayer_ = ""
         mscore_ = ""
         mdifficulty = ""
         mlanguage = ""
@@ -507,8 +507,8 @@ Public Class GSInfo
 
 
             ElseIf splitData(i) = "" & Chr(5) & "player_" Then
-                msssplayer_ = splitData(i + 1)
-                bsas = bsas & "" & Chr(5) & "player_: " & msssplayer_ & vbCrLf
+                mplayer_ = splitData(i + 1)
+                bsas = bsas & "" & Chr(5) & "player_: " & mplayer_ & vbCrLf
 
             ElseIf splitData(i) = "score_" Then
                 mscore_ = splitData(i + 1)
