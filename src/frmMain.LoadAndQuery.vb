@@ -235,7 +235,7 @@ err_:
     End Sub
 #End Region
 
-    Private Sub Form1_Closing(ByVal eventSender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmMain_Closing(ByVal eventSender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         On Error GoTo err_
         ' The incoming cancel flag is kept and written back after exittool, so the close request
         ' goes ahead unchanged.
@@ -262,7 +262,7 @@ err_:
         Resume Next
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The threads started below update controls directly. With this off, those calls are not
         ' checked for the owning thread.
         Control.CheckForIllegalCrossThreadCalls = False

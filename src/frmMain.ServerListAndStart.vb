@@ -321,12 +321,12 @@ Partial Public Class frmMain
         System.Diagnostics.Process.Start("http://www.zalneno.com/index.php?page=donate")
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.WindowsShutDown Then
             UnregisterHotKey(Handle.ToInt32, 0)
         Else
             If ignoreClose = True Then
-                ' Form1_Closing faded the window out; a close that is cancelled shows it again.
+                ' frmMain_Closing faded the window out; a close that is cancelled shows it again.
                 Me.Opacity = 1
                 Me.WindowState = FormWindowState.Minimized
                 e.Cancel = True

@@ -1,15 +1,15 @@
 Public Class screencapgrab
     Dim startPos As Point
     Dim img As Bitmap
-    Private Sub Form3_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
+    Private Sub screencapgrab_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         Me.Close()
     End Sub
-    Private Sub Form3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub screencapgrab_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         frmMain.screencapimage.regionDrawn = False
         frmMain.screencapimage.f2Open = False
     End Sub
 
-    Private Sub Form3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub screencapgrab_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         ' A click after a region exists shows the clean screenshot again, erasing the old
         ' rectangle.
         ' The press starts a drag from this point.
@@ -25,7 +25,7 @@ Public Class screencapgrab
 
     End Sub
 
-    Private Sub Form3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub screencapgrab_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         ' Nothing for a Point is (0,0), so this test means a drag is in progress; MouseUp resets
         ' it to end the drag.
         If startPos <> Nothing Then
@@ -65,11 +65,11 @@ Public Class screencapgrab
         End If
     End Sub
 
-    Private Sub Form3_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+    Private Sub screencapgrab_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         startPos = Nothing
     End Sub
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub screencapgrab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint, True)
         Me.SetStyle(ControlStyles.OptimizedDoubleBuffer, True)
     End Sub

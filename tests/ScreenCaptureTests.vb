@@ -53,9 +53,9 @@ Public Class ScreenCaptureTests
                    ' The drag ends where the pointer stands, so a move of the real pointer marks the same region.
                    Dim grab = My.MyProject.Forms.screencapgrab
                    Dim ending As Point = grab.PointToClient(Cursor.Position)
-                   CallMember(grab, "Form3_MouseDown", grab, New MouseEventArgs(MouseButtons.Left, 1, ending.X - 60, ending.Y - 30, 0))
-                   CallMember(grab, "Form3_MouseMove", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
-                   CallMember(grab, "Form3_MouseUp", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
+                   CallMember(grab, "screencapgrab_MouseDown", grab, New MouseEventArgs(MouseButtons.Left, 1, ending.X - 60, ending.Y - 30, 0))
+                   CallMember(grab, "screencapgrab_MouseMove", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
+                   CallMember(grab, "screencapgrab_MouseUp", grab, New MouseEventArgs(MouseButtons.Left, 0, ending.X, ending.Y, 0))
                End Sub)
         Dim regionShot As String = PressPrintScreen(frm)
         Assert.NotEqual(windowShot, regionShot)

@@ -48,7 +48,7 @@ Public Class ServerTests
         Assert.DoesNotContain(bans, Function(b) b.StartsWith("5678//"))
         Assert.Equal(bans, File.ReadAllLines(Path.Combine(GameFolder, "ban.txt")).Where(Function(l) l <> "").ToList)
 
-        ' The next start loads every list again as Form1_Load does.
+        ' The next start loads every list again as frmMain_Load does.
         Dim again As frmMain = Ui.Run(Function() New frmMain)
         Ui.Run(Sub()
                    CallMember(again, "ArmAPathCheck")

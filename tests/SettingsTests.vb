@@ -144,7 +144,7 @@ Public Class SettingsTests
         Assert.True(Ui.Run(Function() frm.Visible))
         ' Closing the window minimizes it instead.
         Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
-        Ui.Run(Sub() CallMember(frm, "Form1_FormClosing", frm, closing))
+        Ui.Run(Sub() CallMember(frm, "frmMain_FormClosing", frm, closing))
         Assert.True(closing.Cancel)
         Ui.Run(Sub() frm.WindowState = FormWindowState.Normal)
     End Sub

@@ -25,7 +25,7 @@ Public Module TestEnvironment
                                          End If
                                          Return frm
                                      End Function)
-        ' Form1_Load leaves its loading threads (settings, lists, system figures) running; they
+        ' frmMain_Load leaves its loading threads (settings, lists, system figures) running; they
         ' set the controls a test is about to change, so the first show waits for them.
         If shown AndAlso Not _loaded Then
             Ui.Pump(3000)
