@@ -41,7 +41,11 @@ Public Class SettingsTests
                    frm.loadsettings()
                End Sub)
         Assert.Equal(New Object() {True, "7"}, Ui.Run(Function() New Object() {frm.CheckBox2.Checked, frm.autosavetime.Text}))
-        Dim interval As Integer = Ui.Run(Function() frm.Autosavetimer.Interval)
+        ' A tick with the loaded time sets the interval first, so Timer2's own ticks leave it alone.
+        Dim interval As Integer = Ui.Run(Function()
+                                             CallMember(frm, "Timer2_Tick", frm, EventArgs.Empty)
+                                             Return frm.Autosavetimer.Interval
+                                         End Function)
         For Each minutes In {"soon", "0", "99999"}
             Ui.Run(Sub()
                        frm.autosavetime.Text = minutes
