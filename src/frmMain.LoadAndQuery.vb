@@ -416,7 +416,7 @@ err_:
             _Initialized = True
 
             ' This registers PrintScreen with id 0 and no modifier keys.
-            RegisterHotKey(Me.Handle.ToInt32, 0, 0, Keys.PrintScreen)
+            RegisterHotKey(Me.Handle, 0, 0, Keys.PrintScreen)
             Application.DoEvents()
             Me.ResumeLayout()
 

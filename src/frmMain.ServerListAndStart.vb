@@ -323,7 +323,7 @@ Partial Public Class frmMain
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.WindowsShutDown Then
-            UnregisterHotKey(Handle.ToInt32, 0)
+            UnregisterHotKey(Handle, 0)
         Else
             If ignoreClose = True Then
                 ' frmMain_Closing faded the window out; a close that is cancelled shows it again.
@@ -331,7 +331,7 @@ Partial Public Class frmMain
                 Me.WindowState = FormWindowState.Minimized
                 e.Cancel = True
             Else
-                UnregisterHotKey(Handle.ToInt32, 0)
+                UnregisterHotKey(Handle, 0)
             End If
 
         End If
