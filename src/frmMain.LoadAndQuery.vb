@@ -245,13 +245,6 @@ err_:
         For fadeValue = 1 To 0 Step -0.01
             Me.Opacity = fadeValue
         Next
-        ' The counters are disposed only if they were created.
-        If PerformanceCounterCpu0 IsNot Nothing Then
-            PerformanceCounterCpu0.Dispose()
-        End If
-        If PerformanceCounterCpu1 IsNot Nothing Then
-            PerformanceCounterCpu1.Dispose()
-        End If
         exittool()
         e.Cancel = Cancel
         Exit Sub
@@ -296,6 +289,7 @@ err_:
             ' Major version 5 is Windows 2000/XP, so anything below it is refused.
             If System.Environment.OSVersion.Version.Major < 5 Then
                 vistamsgbox("System OS Check", "This application is designed to work only on Windows XP, Windows Server 2003, Windows Vista, Windows Server 2008.", 3, 1, "AlvaTro Version Check Reporter.")
+                ignoreClose = False
                 Me.Close()
             End If
 

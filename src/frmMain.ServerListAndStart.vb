@@ -325,8 +325,9 @@ Partial Public Class frmMain
         If e.CloseReason = CloseReason.WindowsShutDown Then
             UnregisterHotKey(Handle, 0)
         Else
-            If ignoreClose = True Then
-                ' frmMain_Closing faded the window out; a close that is cancelled shows it again.
+            ' The user's own close minimizes instead; an exit that the program asks for goes ahead.
+            ' frmMain_Closing faded the window out; a close that is cancelled shows it again.
+            If ignoreClose = True And e.CloseReason = CloseReason.UserClosing Then
                 Me.Opacity = 1
                 Me.WindowState = FormWindowState.Minimized
                 e.Cancel = True

@@ -151,5 +151,13 @@ Public Class SettingsTests
         Ui.Run(Sub() CallMember(frm, "frmMain_FormClosing", frm, closing))
         Assert.True(closing.Cancel)
         Ui.Run(Sub() frm.WindowState = FormWindowState.Normal)
+        ' An exit that the program asks for (Restore's Application.Exit) is not turned into a
+        ' minimize, so the faded window is left as it is. It comes already cancelled here, so that
+        ' its End does not stop the test run.
+        Dim exitCall As New FormClosingEventArgs(CloseReason.ApplicationExitCall, True)
+        Ui.Run(Sub() frm.Opacity = 0.5)
+        Ui.Run(Sub() CallMember(frm, "frmMain_FormClosing", frm, exitCall))
+        Assert.Equal(0.5, Ui.Run(Function() frm.Opacity))
+        Ui.Run(Sub() frm.Opacity = 1)
     End Sub
 End Class

@@ -61,6 +61,14 @@ Public Class SystemInfoTests
         Dim frm = MainForm()
         Assert.Equal(ProcValue("/proc/cpuinfo", "model name"), Ui.Run(Function() frm.LabelName.Text).Split(" "c)(0))
         Assert.Equal("Number of CPUs/Cores: " & Environment.ProcessorCount, Ui.Run(Function() frm.LabelNumCpu.Text))
+        ' A close of the window that is answered Cancel leaves the meters working.
+        Ui.Answers.Enqueue("Cancel")
+        Ui.Run(Sub()
+                   CallMember(frm, "frmMain_Closing", frm, New System.ComponentModel.CancelEventArgs())
+                   CallMember(frm, "frmMain_FormClosing", frm, New FormClosingEventArgs(CloseReason.UserClosing, False))
+                   frm.WindowState = FormWindowState.Normal
+               End Sub)
+        Ui.Pump(1500)
         ' The meter follows the load: busy threads on every core lift CPU 0 above 0 %.
         Dim busy As Boolean = True
         For i = 1 To Environment.ProcessorCount
